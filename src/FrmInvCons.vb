@@ -1,0 +1,154 @@
+Imports Devart.Data.Oracle
+
+Public Class FrmInvCons
+
+    Public strINVID As String
+    Public strUBICAID As String
+    Dim strCodigo As String
+
+    Private Sub BtBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtBack.Click
+        FrmInvUbi.Show()
+        Me.Hide()
+    End Sub
+
+    Private Sub Listar()
+        Try
+            Cursor.Current = Cursors.WaitCursor
+
+            If OraConn.State = ConnectionState.Closed Then OraConn.Open()
+            ' Unset ids are sent as empty strings rather than Nothing, so both parameters always
+            ' carry a value.
+            Dim SelCmd As New OracleCommand("Select REFERENCIA, CANTIDAD, CAPTURADO, ID From Comp01.INVDATA where IDINV = :IDINV and IDUBICA = :IDUBICA Order By ID DESC", OraConn)
+            SelCmd.Parameters.AddWithValue("IDINV", If(strINVID, String.Empty))
+            SelCmd.Parameters.AddWithValue("IDUBICA", If(strUBICAID, String.Empty))
+            OraAdapter = New OracleDataAdapter(SelCmd)
+            Dim OraCom As New OracleCommandBuilder(OraAdapter)
+            Dim dt As New DataTable
+            Dim Col1, colX, Col2, Col4 As DataColumn
+            Dim numeroR As Integer
+
+            dt.Locale = System.Globalization.CultureInfo.InvariantCulture
+
+            OraAdapter.Fill(dt)
+
+
+            ' Read-only columns keep edits in the grid from reaching the table; quantities change
+            ' only through the editor.
+            dt.Columns(0).ReadOnly = True
+            dt.Columns(1).ReadOnly = True
+            dt.Columns(2).ReadOnly = True
+            dt.Columns(3).ReadOnly = True
+            BS1.DataSource = dt
+
+            DataGrid1.TableStyles.Clear()
+
+            Dim ts As New DataGridTableStyle
+            ts.MappingName = dt.TableName
+            Col1 = dt.Columns(0)
+            colX = dt.Columns(1)
+            Col2 = dt.Columns(2)
+            Col4 = dt.Columns(3)
+
+            Dim tc20 As New DataGridTextBoxColumn
+
+            Dim tc21 As New DataGridTextBoxColumn
+
+            Dim tc22 As New DataGridTextBoxColumn
+
+            Dim tc23 As New DataGridTextBoxColumn
+            tc23.Width = 20
+            tc23.MappingName = Col4.ColumnName
+            tc23.HeaderText = Col4.ColumnName
+
+            tc21.Width = 100
+            tc21.MappingName = Col1.ColumnName
+            tc21.HeaderText = Col1.ColumnName
+
+            tc20.Width = 40
+            tc20.MappingName = colX.ColumnName
+            tc20.HeaderText = colX.ColumnName
+
+
+            tc22.Width = 140
+            tc22.MappingName = Col2.ColumnName
+            tc22.HeaderText = Col2.ColumnName
+
+            ts.GridColumnStyles.Add(tc21)
+            ts.GridColumnStyles.Add(tc20)
+            ts.GridColumnStyles.Add(tc22)
+            ts.GridColumnStyles.Add(tc23)
+            DataGrid1.TableStyles.Add(ts)
+            DataGrid1.Enabled = True
+            numeroR = 0
+
+            ' This count covers every row of INVDATA, not only this inventory and location, so the
+            ' grid is disabled only when the whole table is empty.
+            OraCmd = New OracleCommand("Select Count(*) from COMP01.INVDATA", OraConn)
+            OraReader = OraCmd.ExecuteReader()
+
+            While OraReader.Read()
+                numeroR = CInt(OraReader.GetValue(0))
+            End While
+            OraReader.Close()
+
+            If numeroR = 0 Then DataGrid1.Enabled = False
+
+            Cursor.Current = Cursors.Default
+        Catch ex As RowNotInTableException
+            Cursor.Current = Cursors.Default
+            MessageBox.Show("No Hay Datos en la base de datos")
+
+        End Try
+
+
+    End Sub
+
+
+    ''' <summary>
+    ''' The list reloads on every activation, so edits show when the form comes back. On first
+    ''' display it runs after Load too, so the query runs twice.
+    ''' </summary>
+    Private Sub FrmInvCons_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+        Datos()
+    End Sub
+
+    Private Sub FrmInvCons_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Datos()
+    End Sub
+
+    Private Sub DataGrid1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DataGrid1.MouseUp
+        Try
+            Dim celIndex As Long
+
+            celIndex = DataGrid1.CurrentRowIndex
+            ' Grid column positions follow the style order: 0 reference, 1 quantity, 3 ID. With no
+            ' current row the lookup throws and the catch below ignores the tap.
+            strCodigo = Trim(DataGrid1.Item(CInt(celIndex), 3))
+
+            FrmInvConsEdit.LblRef.Text = Trim(DataGrid1.Item(CInt(celIndex), 0))
+            FrmInvConsEdit.TxtCant.Text = Trim(DataGrid1.Item(CInt(celIndex), 1))
+            FrmInvConsEdit.strID = strCodigo
+
+            ' The editor is shown before its box takes focus, and the quantity is preselected so
+            ' typing replaces it.
+            FrmInvConsEdit.Show()
+            FrmInvConsEdit.TxtCant.SelectAll()
+            FrmInvConsEdit.TxtCant.Focus()
+
+            Me.Hide()
+        Catch ex As Exception
+
+        End Try
+
+
+    End Sub
+
+    Public Sub Datos()
+        DataGrid1.DataSource = BS1
+        Listar()
+    End Sub
+
+    Private Sub DataGrid1_CurrentCellChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGrid1.CurrentCellChanged
+
+    End Sub
+End Class
