@@ -1,0 +1,30 @@
+#!/usr/bin/env bash
+# bash run.sh        builds if needed, lays out /Application/Casio and starts BeltaLor under Mono
+# bash run.sh test   builds and runs the tests
+set -euo pipefail
+cd "$(dirname "$0")"
+casio=/Application/Casio
+export MONO_IOMAP=all
+
+if [ "${1:-}" = test ]; then
+  dotnet build tests/BeltaLor.Tests.vbproj -nologo -v q
+  runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
+  # The tests make their own INV.sdf in the handheld's folder; the one there is kept aside meanwhile.
+  mkdir -p $casio/keep
+  for f in INV.sdf INV.sdf-wal INV.sdf-shm; do [ -f $casio/$f ] && mv $casio/$f $casio/keep/; done
+  trap 'rm -f $casio/INV.sdf*; mv $casio/keep/* $casio/ 2>/dev/null; rmdir $casio/keep' EXIT
+  xvfb-run -a mono "$runner" tests/bin/Debug/net48/BeltaLor.Tests.dll
+  exit
+fi
+
+dotnet build src/BeltaLor.vbproj -nologo -v q
+mkdir -p $casio/Data $casio/BackUp $casio/Pedido $casio/PaiSeries $casio/Revision/Reportes
+cp stubs/conn.ini stubs/PDT.txt $casio/
+if [ ! -f $casio/INV.sdf ]; then
+  cat stubs/server-schema.sql stubs/server-sample.sql | sqlite3 $casio/INV.sdf >/dev/null
+fi
+if [ -n "${DISPLAY:-}" ]; then
+  exec mono src/bin/Debug/net48/BeltaLor.exe
+else
+  exec xvfb-run -a mono src/bin/Debug/net48/BeltaLor.exe
+fi

@@ -1,0 +1,133 @@
+' Shared SQLite plumbing of the stand-ins for Devart.Data.Oracle and System.Data.SqlServerCe
+' (not the real libraries): statements run on a SQLite file through Mono.Data.Sqlite.
+' A reader is handed out over rows already read into a DataTable, so that no open reader keeps
+' a SQLite statement, and with it a lock, alive.
+Imports System.Globalization
+Imports System.IO
+Imports Mono.Data.Sqlite
+
+Namespace SqliteStandIn
+
+    Public MustInherit Class StandInConnection
+        Protected Friend Lite As SqliteConnection
+
+        Public ReadOnly Property State As ConnectionState
+            Get
+                If Lite Is Nothing Then Return ConnectionState.Closed
+                Return Lite.State
+            End Get
+        End Property
+
+        ''' <summary>Opens SQLite on database; a missing file fails as an unreachable server would.</summary>
+        Protected Sub OpenLite(ByVal database As String, ByVal attachAs As String)
+            database = database.Replace("\", "/")
+            If Not File.Exists(database) Then Throw New IOException("No se encuentra la base de datos: " & database)
+            If attachAs = "" Then
+                Lite = New SqliteConnection("Data Source=" & database)
+            Else
+                Lite = New SqliteConnection("Data Source=:memory:")
+            End If
+            Lite.Open()
+            Using pragma As New SqliteCommand("PRAGMA busy_timeout = 10000", Lite)
+                pragma.ExecuteNonQuery()
+            End Using
+            If attachAs <> "" Then
+                Using attach As New SqliteCommand("ATTACH DATABASE :file AS " & attachAs, Lite)
+                    attach.Parameters.AddWithValue("file", database)
+                    attach.ExecuteNonQuery()
+                End Using
+            End If
+        End Sub
+
+        Public Sub Close()
+            If Lite IsNot Nothing Then Lite.Close()
+            Lite = Nothing
+        End Sub
+    End Class
+
+    Public Class StandInParameter
+        Friend Name As String
+        Public Property Value As Object
+    End Class
+
+    Public Class StandInParameterCollection
+        Friend ReadOnly Items As New List(Of StandInParameter)
+
+        Public Function AddWithValue(ByVal name As String, ByVal value As Object) As StandInParameter
+            Dim p As New StandInParameter With {.Name = name, .Value = value}
+            Items.Add(p)
+            Return p
+        End Function
+    End Class
+
+    Public MustInherit Class StandInCommand
+        Private ReadOnly sql As String
+        Private ReadOnly connection As StandInConnection
+        Protected ReadOnly Bound As StandInParameterCollection
+
+        Protected Sub New(ByVal sql As String, ByVal connection As StandInConnection, ByVal parameters As StandInParameterCollection)
+            Me.sql = Translate(sql)
+            Me.connection = connection
+            Bound = parameters
+        End Sub
+
+        Protected Overridable Function Translate(ByVal sql As String) As String
+            Return sql
+        End Function
+
+        ''' <summary>Runs the statement and returns the rows it gives (none for INSERT, UPDATE, DELETE).</summary>
+        Friend Function Run(ByVal table As DataTable) As Integer
+            If connection Is Nothing OrElse connection.State <> ConnectionState.Open Then
+                Throw New InvalidOperationException("La conexión no está abierta")
+            End If
+            Using cmd As New SqliteCommand(sql, connection.Lite)
+                For Each p In Bound.Items
+                    cmd.Parameters.AddWithValue(p.Name, If(p.Value, DBNull.Value))
+                Next
+                Using adapter As New SqliteDataAdapter(cmd)
+                    Return adapter.Fill(table)
+                End Using
+            End Using
+        End Function
+    End Class
+
+    Public MustInherit Class StandInReader
+        Private ReadOnly rows As DataTable
+        Private current As Integer = -1
+
+        Protected Sub New(ByVal command As StandInCommand)
+            rows = New DataTable()
+            rows.Locale = CultureInfo.InvariantCulture
+            command.Run(rows)
+        End Sub
+
+        Public Function Read() As Boolean
+            current += 1
+            Return current < rows.Rows.Count
+        End Function
+
+        Public Function GetValue(ByVal i As Integer) As Object
+            Return rows.Rows(current)(i)
+        End Function
+
+        ''' <summary>The text of any value, numbers included, as the code reads NUMBER columns.</summary>
+        Public Function GetString(ByVal i As Integer) As String
+            Return Convert.ToString(GetValue(i), CultureInfo.InvariantCulture)
+        End Function
+
+        Public Function IsDBNull(ByVal i As Integer) As Boolean
+            Return Convert.IsDBNull(GetValue(i))
+        End Function
+
+        Default Public ReadOnly Property Item(ByVal name As String) As Object
+            Get
+                Return rows.Rows(current)(name)
+            End Get
+        End Property
+
+        Public Sub Close()
+            current = rows.Rows.Count
+        End Sub
+    End Class
+
+End Namespace
