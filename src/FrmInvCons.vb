@@ -38,9 +38,9 @@ Public Class FrmInvCons
             dt.Columns(1).ReadOnly = True
             dt.Columns(2).ReadOnly = True
             dt.Columns(3).ReadOnly = True
+            DataGrid1.TableStyles.Clear()
             BS1.DataSource = dt
 
-            DataGrid1.TableStyles.Clear()
 
             Dim ts As New DataGridTableStyle
             ts.MappingName = dt.TableName

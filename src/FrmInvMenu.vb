@@ -69,10 +69,10 @@ Public Class FrmInvMenu
             tSource.Columns(1).ReadOnly = True
             tSource.Columns(1).ReadOnly = True
 
+            Me.DataGrid1.TableStyles.Clear()
             BS1.DataSource = tSource
 
             '*Crea las columnas
-            Me.DataGrid1.TableStyles.Clear()
             Dim gList1 As New DataGridTableStyle
             ' The style is applied only while MappingName equals the bound table's name.
             gList1.MappingName = tSource.TableName

@@ -190,8 +190,8 @@ Public Class FrmInvUbi
             dt.Columns.Item(0).ReadOnly = True
             dt.Columns.Item(1).ReadOnly = True
             dt.Columns.Item(2).ReadOnly = True
-            BS1.DataSource = dt
             DataGrid1.TableStyles.Clear()
+            BS1.DataSource = dt
             Dim ts1 As New DataGridTableStyle
             ' The DataGrid applies a table style only when MappingName equals the name of the
             ' bound table.

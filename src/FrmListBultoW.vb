@@ -74,10 +74,10 @@ Public Class FrmListBultoW
             tabla.Columns(0).ReadOnly = True
             tabla.Columns(1).ReadOnly = True
             tabla.Columns(2).ReadOnly = True
-            BSList.DataSource = tabla
             ' Listar runs again after each package save. Clearing first stops table styles from
-            ' piling up on the grid.
+            ' piling up on the grid, and leaves none bound to the old table when the new one comes.
             DataGrid1.TableStyles.Clear()
+            BSList.DataSource = tabla
             Dim dgts1 As New DataGridTableStyle
             dgts1.MappingName = tabla.TableName
             Dim dgc0 As DataColumn = tabla.Columns(0)

@@ -94,9 +94,9 @@ Public Class FrmListConsultas
             MyData.Columns(3).ReadOnly = True
             MyData.Columns(4).ReadOnly = True
 
+            DataGrid1.TableStyles.Clear()
             BSList.DataSource = MyData
 
-            DataGrid1.TableStyles.Clear()
 
             'Crea el estilo de tabla y define la tabla de la que procede 
             'Las definiciones de columna del DataGrid proceden

@@ -2,6 +2,8 @@ Imports System.Collections.Concurrent
 Imports System.Reflection
 Imports System.Threading
 
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Runs each test's steps on one thread, as the program runs its forms (the default instances
 ''' belong to the thread that first asks for them), and answers the message boxes they show.
@@ -66,6 +68,12 @@ Public Module Ui
         Next
     End Sub
 
+    ''' <summary>The screen comes to the front, as the handheld's window system brings it.</summary>
+    Public Sub Activate(ByVal form As Form)
+        Pump()
+        GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {EventArgs.Empty})
+    End Sub
+
     ''' <summary>A key pressed in control, as the handheld's keypad sends it.</summary>
     Public Sub Press(ByVal control As Control, ByVal key As Keys)
         control.GetType().GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {New KeyEventArgs(key)})
@@ -73,7 +81,10 @@ Public Module Ui
 
     ''' <summary>A tap on a grid's row.</summary>
     Public Sub Tap(ByVal grid As DataGrid, ByVal row As Integer)
-        grid.CurrentRowIndex = row
-        GetType(Control).GetMethod("OnMouseUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+        Dim cell = grid.GetCellBounds(row, 0)
+        Dim tap As New MouseEventArgs(MouseButtons.Left, 1, cell.X + cell.Width \ 2, cell.Y + cell.Height \ 2, 0)
+        For Each raise In {"OnMouseDown", "OnMouseUp"}
+            grid.GetType().GetMethod(raise, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {tap})
+        Next
     End Sub
 End Module
