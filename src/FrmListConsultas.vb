@@ -53,8 +53,8 @@ Public Class FrmListConsultas
     End Sub
 
     Private Sub BT_Buscar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_Buscar.Click
-
-
+        DataGrid1.DataSource = BSList
+        Listar()
     End Sub
 
     ''' <summary>
