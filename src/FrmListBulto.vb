@@ -220,6 +220,8 @@ Public Class FrmListBulto
 
             Dim recordsMatched As Boolean = False
 
+            LSqlCmd = New SqlCeCommand("Select Count(*) As Datos From ListData Where Pedido = @pedido", SqlConn)
+            LSqlCmd.Parameters.AddWithValue("@pedido", LblPedido.Text)
             ListReader = LSqlCmd.ExecuteReader
             Do While ListReader.Read
                 ' Keeps only the last row's "Datos" value; with no rows, num stays 0.

@@ -377,8 +377,33 @@ Public Class FrmListCap
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Counts the order's lines; with any, the order's weight is asked next (FrmListPeso returns here).
+    ''' </summary>
     Private Sub VerifyCap()
-
+        Dim num As Integer = 0
+        Try
+            If OraConn.State = ConnectionState.Closed Then OraConn.Open()
+            OraCmd = New OracleCommand("Select Count(*) from COMP01.ListData where pedido = :pPedido", OraConn)
+            OraCmd.Parameters.AddWithValue("pPedido", LblPedido.Text)
+            OraReader = OraCmd.ExecuteReader
+            While OraReader.Read()
+                num = OraReader.GetValue(0)
+            End While
+            OraReader.Close()
+            If num = 0 Then
+                MsgBox("No hay registros en este pedido", MsgBoxStyle.Exclamation)
+            Else
+                FrmListPeso.LblPedido.Text = LblPedido.Text
+                FrmListPeso.LblSalir.Text = "CA"
+                FrmListPeso.Show()
+                FrmListPeso.TxtPeso.SelectAll()
+                FrmListPeso.TxtPeso.Focus()
+                Me.Hide()
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message.ToString)
+        End Try
     End Sub
 
     Private Sub Acumulado()

@@ -43,6 +43,8 @@ Public Class FrmListPeso
     Private Sub ImpSalir()
         ' False overwrites any earlier file for this order number.
         Dim archivo As New StreamWriter("\Application\Casio\Pedido\" & LblPedido.Text & ".txt", False)
+        SqlCmd = New SqlCeCommand("Select Pedido, BultoIni, BultoFin, Referencia, Codigo, Descripcion, Cantidad, KG, M3, UsuarioPDT From ListData Where Pedido = @pedido", SqlConn)
+        SqlCmd.Parameters.AddWithValue("@pedido", LblPedido.Text)
         InvReader = SqlCmd.ExecuteReader()
         While InvReader.Read()
             Dim valor As String
@@ -120,6 +122,9 @@ Public Class FrmListPeso
         Dim pesoTotal As Double = 0
         Dim ultimo As String = CStr(0)
         Try
+            ' Column 2 is the package's first number, so the package's rows come together.
+            SqlCmd = New SqlCeCommand("Select Pedido, PesoBulto, BultoIni From ListData Where Pedido = @pedido Order By BultoIni, BultoFin", SqlConn)
+            SqlCmd.Parameters.AddWithValue("@pedido", LblPedido.Text)
             ListReader = SqlCmd.ExecuteReader()
             While ListReader.Read()
                 If LblPedido.Text = Trim(ListReader.GetString(0)) Then
@@ -142,6 +147,8 @@ Public Class FrmListPeso
     Private Sub GuardarPeso()
         Try
             Dim encontrado As Boolean = False
+            SqlCmd = New SqlCeCommand("Select Pedido, Peso From PedidoPeso Where Pedido = @pedido", SqlConn)
+            SqlCmd.Parameters.AddWithValue("@pedido", LblPedido.Text)
             ListReader = SqlCmd.ExecuteReader()
             While ListReader.Read()
                 If LblPedido.Text = Trim(ListReader.GetString(0)) Then
@@ -150,6 +157,9 @@ Public Class FrmListPeso
             End While
             If Not encontrado Then
                 Try
+                    SqlCmd = New SqlCeCommand("Insert Into PedidoPeso (Pedido, Peso) Values (@pedido, @peso)", SqlConn)
+                    SqlCmd.Parameters.AddWithValue("@pedido", LblPedido.Text)
+                    SqlCmd.Parameters.AddWithValue("@peso", TxtPeso.Text)
                     InvAdap = New SqlCeDataAdapter(SqlCmd)
                     Dim cmdBuilder As New SqlCeCommandBuilder(InvAdap)
                     Dim tabla As New DataTable()
@@ -160,6 +170,9 @@ Public Class FrmListPeso
                 End Try
             Else
                 Try
+                    SqlCmd = New SqlCeCommand("Update PedidoPeso Set Peso = @peso Where Pedido = @pedido", SqlConn)
+                    SqlCmd.Parameters.AddWithValue("@peso", TxtPeso.Text)
+                    SqlCmd.Parameters.AddWithValue("@pedido", LblPedido.Text)
                     InvAdap = New SqlCeDataAdapter(SqlCmd)
                     Dim cmdBuilder As New SqlCeCommandBuilder(InvAdap)
                     Dim tabla As New DataTable()
@@ -177,6 +190,8 @@ Public Class FrmListPeso
     Private Sub mostrarpeso()
         Try
             Dim encontrado As Boolean = False
+            SqlCmd = New SqlCeCommand("Select Pedido, Peso From PedidoPeso Where Pedido = @pedido", SqlConn)
+            SqlCmd.Parameters.AddWithValue("@pedido", LblPedido.Text)
             ListReader = SqlCmd.ExecuteReader()
             While ListReader.Read()
                 If LblPedido.Text = Trim(ListReader.GetString(0)) Then

@@ -18,6 +18,15 @@ Public Class FrmListSeriePais
             ' LblIni.Text holds the only running count; VB converts the label text to a number for
             ' the addition and back to text on assignment.
             LblIni.Text = LblIni.Text + 1
+            LSqlCmd = New SqlCeCommand("Insert Into SeriePais (Pedido, Bulto, Codigo, Referencia, Pais, Serie, UsuarioPDT, FechaCap) Values (@pedido, @bulto, @codigo, @referencia, @pais, @serie, @usuario, @fecha)", SqlConn)
+            LSqlCmd.Parameters.AddWithValue("@pedido", Lbl_Pedido.Text)
+            LSqlCmd.Parameters.AddWithValue("@bulto", Lbl_Bulto.Text)
+            LSqlCmd.Parameters.AddWithValue("@codigo", Lbl_Codigo.Text)
+            LSqlCmd.Parameters.AddWithValue("@referencia", Lbl_Ref.Text)
+            LSqlCmd.Parameters.AddWithValue("@pais", Txt_Pais.Text)
+            LSqlCmd.Parameters.AddWithValue("@serie", Txt_Serie.Text)
+            LSqlCmd.Parameters.AddWithValue("@usuario", FrmInicio.LblUserID.Text)
+            LSqlCmd.Parameters.AddWithValue("@fecha", Date.Now)
             ListAdap = New SqlCeDataAdapter(LSqlCmd)
             Dim ListCommandBuilder As SqlCeCommandBuilder = New SqlCeCommandBuilder(ListAdap)
             Dim ListTable As DataTable = New DataTable
@@ -42,6 +51,11 @@ Public Class FrmListSeriePais
 
     Private Sub Listar()
         Try
+            ' The current code's serials: country and serial are columns 4 and 5.
+            SqlCmd = New SqlCeCommand("Select Pedido, Bulto, Codigo, Referencia, Pais, Serie From SeriePais Where Pedido = @pedido And Codigo = @codigo", SqlConn)
+            SqlCmd.Parameters.AddWithValue("@pedido", Lbl_Pedido.Text)
+            SqlCmd.Parameters.AddWithValue("@codigo", Lbl_Codigo.Text)
+            InvAdap = New SqlCeDataAdapter(SqlCmd)
             Dim InvdCommandBuilder As SqlCeCommandBuilder = New SqlCeCommandBuilder(InvAdap)
             Dim InvTable As DataTable = New DataTable
             InvTable.Locale = System.Globalization.CultureInfo.InvariantCulture
@@ -72,6 +86,8 @@ Public Class FrmListSeriePais
                 ' False overwrites any earlier file for the same order, so each save holds the
                 ' full list.
                 Dim ArchText As New StreamWriter("\Application\Casio\PaiSeries\PS" & Lbl_Pedido.Text & ".txt", False)
+                SqlCmd = New SqlCeCommand("Select Pedido, Bulto, Codigo, Referencia, Pais, Serie, UsuarioPDT, FechaCap, ID From SeriePais Where Pedido = @pedido", SqlConn)
+                SqlCmd.Parameters.AddWithValue("@pedido", Lbl_Pedido.Text)
                 InvReader = SqlCmd.ExecuteReader
                 While InvReader.Read
                     ' The first seven columns must be strings; the last two go through GetValue
@@ -107,7 +123,11 @@ Public Class FrmListSeriePais
         ' plus both boxes filled.
         If Txt_Pais.Text <> "" And Txt_Serie.Text <> "" And StrBorrar = "SI" Then
             Try
-
+                LSqlCmd = New SqlCeCommand("Delete From SeriePais Where Pedido = @pedido And Codigo = @codigo And Pais = @pais And Serie = @serie", SqlConn)
+                LSqlCmd.Parameters.AddWithValue("@pedido", Lbl_Pedido.Text)
+                LSqlCmd.Parameters.AddWithValue("@codigo", Lbl_Codigo.Text)
+                LSqlCmd.Parameters.AddWithValue("@pais", Txt_Pais.Text)
+                LSqlCmd.Parameters.AddWithValue("@serie", Txt_Serie.Text)
                 ListAdap = New SqlCeDataAdapter(LSqlCmd)
                 Dim ListCommandBuilder As SqlCeCommandBuilder = New SqlCeCommandBuilder(ListAdap)
                 Dim ListTable As DataTable = New DataTable

@@ -9,6 +9,7 @@ Module Module_Connect
     Public ConnectFile As StreamReader = New System.IO.StreamReader("\Application\Casio\conn.ini")
     Public ConnectionString As String = ConnectFile.ReadLine
     Public OraConn As New OracleConnection(ConnectionString)
+    Public SqlConn As New SqlCeConnection("Data Source=\Application\Casio\INV.sdf")
     Public OraCmd As OracleCommand
     Public OraCmd2 As OracleCommand
     Public OraReader As OracleDataReader

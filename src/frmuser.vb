@@ -77,6 +77,7 @@ Public Class FrmUser
                 Module_Connect.OraConn.Open()
                 LblLastUp.Text = "Conexión:" & Module_Connect.OraConn.State.ToString
             End If
+            If Module_Connect.SqlConn.State = ConnectionState.Closed Then Module_Connect.SqlConn.Open()
 
         Catch ex As Exception
             MsgBox("Iniciando conexión: " & ex.Message.ToString)

@@ -22,11 +22,9 @@ Namespace SqliteStandIn
         Protected Sub OpenLite(ByVal database As String, ByVal attachAs As String)
             database = database.Replace("\", "/")
             If Not File.Exists(database) Then Throw New IOException("No se encuentra la base de datos: " & database)
-            If attachAs = "" Then
-                Lite = New SqliteConnection("Data Source=" & database)
-            Else
-                Lite = New SqliteConnection("Data Source=:memory:")
-            End If
+            ' Mono.Data.Sqlite sets the journal mode on Open (Delete unless told): WAL keeps the
+            ' handheld's and the server's connections on the one file from blocking each other.
+            Lite = New SqliteConnection("Journal Mode=WAL;Data Source=" & If(attachAs = "", database, ":memory:"))
             Lite.Open()
             Using pragma As New SqliteCommand("PRAGMA busy_timeout = 10000", Lite)
                 pragma.ExecuteNonQuery()
@@ -84,8 +82,17 @@ Namespace SqliteStandIn
                 For Each p In Bound.Items
                     cmd.Parameters.AddWithValue(p.Name, If(p.Value, DBNull.Value))
                 Next
-                Using adapter As New SqliteDataAdapter(cmd)
-                    Return adapter.Fill(table)
+                ' Values keep the type each row stores (a NUMBER column holds 1 and 0.8 alike).
+                Using reader = cmd.ExecuteReader()
+                    For i = 0 To reader.FieldCount - 1
+                        table.Columns.Add(If(table.Columns.Contains(reader.GetName(i)), "", reader.GetName(i)), GetType(Object))
+                    Next
+                    Dim values(reader.FieldCount - 1) As Object
+                    While reader.Read()
+                        reader.GetValues(values)
+                        table.Rows.Add(values)
+                    End While
+                    Return table.Rows.Count
                 End Using
             End Using
         End Function

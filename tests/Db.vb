@@ -1,6 +1,6 @@
 ''' <summary>
 ''' The handheld's folder and its database for the tests: /Application/Casio/INV.sdf made anew from
-''' the stand-in server's schema, read and written here with the sqlite3 tool.
+''' the stand-in server's schema and the local one, read and written here with the sqlite3 tool.
 ''' </summary>
 Public Module Db
     Public Const Casio As String = "/Application/Casio/"
@@ -24,7 +24,7 @@ Public Module Db
             For Each f In {"INV.sdf", "INV.sdf-wal", "INV.sdf-shm"}
                 File.Delete(Casio & f)
             Next
-            Exec(File.ReadAllText(Path.Combine(Root, "stubs/server-schema.sql")))
+            Exec(File.ReadAllText(Path.Combine(Root, "stubs/server-schema.sql")) & File.ReadAllText(Path.Combine(Root, "src/local-schema.sql")))
             File.Copy(Path.Combine(Root, "stubs/conn.ini"), Casio & "conn.ini", True)
             File.WriteAllText(Casio & "PDT.txt", "07" & vbLf)
             made = True

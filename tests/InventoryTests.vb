@@ -13,9 +13,7 @@ Public Class InventoryTests
 
     ''' <summary>Main menu, "Toma de Inventario", a tap on the inventory's row and Comenzar.</summary>
     Private Shared Function OpenInventory(ByVal row As Integer) As FrmInvUbi
-        Dim menu = MyProject.Forms.FrmInicio
-        menu.Show()
-        menu.LblUserID.Text = "007"
+        Dim menu = MainMenu()
         menu.BT_Inv.PerformClick()
         Dim list = MyProject.Forms.FrmInvMenu
         Activate(list)
@@ -30,9 +28,7 @@ Public Class InventoryTests
         Db.Fresh("INVID")
         Db.Exec("INSERT INTO INVID (ID, INVID) VALUES (3, 'INV-A'), (4, 'INV-B')")
         Run(Sub()
-                Dim menu = MyProject.Forms.FrmInicio
-                menu.Show()
-                menu.LblUserID.Text = "007"
+                Dim menu = MainMenu()
                 menu.BT_Inv.PerformClick()
                 Dim list = MyProject.Forms.FrmInvMenu
                 Activate(list)

@@ -4,7 +4,7 @@ Imports BeltaLor.My
 Public Class PackingTests
 
     Private Shared Sub Order()
-        Db.Fresh("ListData", "arfafec", "arccmc", "arinda", "arincodalt", "arinma")
+        Db.Fresh("ListData", "PedidoPeso", "SeriePais", "arfafec", "arccmc", "arinda", "arincodalt", "arinma")
         Db.Exec("INSERT INTO arccmc VALUES ('90', 'C1', 'CLIENTE UNO'), ('91', 'C2', 'CLIENTE DOS');" &
                 "INSERT INTO arfafec VALUES ('90', '500', 'C1'), ('91', '501', 'C2');" &
                 "INSERT INTO arinda VALUES ('90', 'B100', 'SILLA', 'S', 'M', 'S', 0.25, 4.5), ('90', 'B200', 'MESA', 'S', 'M', 'M', 0.8, 12), ('90', 'B300', 'COJIN', 'S', 'M', 'C', NULL, NULL), ('91', 'A100', 'TORNILLO', 'S', 'F', 'T', 1, 1);" &
@@ -13,15 +13,13 @@ Public Class PackingTests
     End Sub
 
     Private Shared Sub Lines()
-        Db.Exec("INSERT INTO ListData (Pedido, BultoIni, BultoFin, Referencia, Codigo, Cantidad, KG, M3, UsuarioPDT, PesoBulto, PesoPedido) VALUES " &
-                "('500', '0001', '0002', 'B100', '7502', 4, 18, 1, '007', 30, 39), ('500', '0001', '0002', 'B200', '7503', 1, 12, 0.8, '007', 30, 39), ('500', '0003', '0003', 'B100', '7502', 2, 9, 0.5, '008', 9, 39)")
+        Db.Exec("INSERT INTO ListData (Pedido, BultoIni, BultoFin, Referencia, Codigo, Descripcion, Cantidad, KG, M3, UsuarioPDT, PesoBulto, PesoPedido) VALUES " &
+                "('500', '0001', '0002', 'B100', '7502', 'SILLA', 4, 18, 1, '007', 30, 39), ('500', '0001', '0002', 'B200', '7503', 'MESA', 1, 12, 0.8, '007', 30, 39), ('500', '0003', '0003', 'B100', '7502', 'SILLA', 2, 9, 0.5, NULL, 9, 39)")
     End Sub
 
     ''' <summary>Main menu, "Lista de Empaque", the order typed with Enter.</summary>
     Private Shared Function OpenOrder(ByVal number As String) As FrmListPedido
-        Dim menu = MyProject.Forms.FrmInicio
-        menu.Show()
-        menu.LblUserID.Text = "007"
+        Dim menu = MainMenu()
         menu.BT_Lista.PerformClick()
         Dim orderScreen = MyProject.Forms.FrmListPedido
         orderScreen.TxtPedido.Text = number
@@ -178,6 +176,110 @@ Public Class PackingTests
                 weights.btAct.PerformClick()
                 Assert.Equal("31.5|41" & vbLf & "31.5|41" & vbLf & "|41", Db.Exec("SELECT PesoBultoReal, PesoPedidoReal FROM ListData ORDER BY ID"))
                 Assert.Equal("31.5", CStr(weights.DataGrid1.Item(0, 2)))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FinishingNeedsLinesAndAsksTheWeight()
+        Order()
+        Run(Sub()
+                Dim range = OpenRange("1", "2")
+                range.BtFin.PerformClick()
+                range.BtOk.PerformClick()
+                Dim capture = MyProject.Forms.FrmListCap
+                capture.Button_Salir.PerformClick()
+                Assert.Equal({"No hay registros en este pedido", "¿Esta seguro de haber finalizado la captura de este pedido?", "No hay registros en este pedido"}, Said)
+                Assert.True(capture.Visible)
+
+                Lines()
+                capture.Button_Salir.PerformClick()
+                Dim weight = MyProject.Forms.FrmListPeso
+                Assert.True(weight.Visible)
+                Assert.Equal("500|CA", weight.LblPedido.Text & "|" & weight.LblSalir.Text)
+                weight.BT_Cancel.PerformClick()
+                Assert.True(capture.Visible)
+                capture.Button_Cambulto.PerformClick()
+                range.BtFin.PerformClick()
+                Assert.Equal("500|ME", weight.LblPedido.Text & "|" & weight.LblSalir.Text)
+                weight.BT_Cancel.PerformClick()
+                Assert.True(range.Visible)
+                Assert.False(weight.Visible)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub OrderWeightIsStoredAndExported()
+        Order()
+        Lines()
+        Dim export = Db.Casio & "Pedido/500.txt"
+        File.Delete(export)
+        Run(Sub()
+                OpenRange("1", "2").BtFin.PerformClick()
+                Dim weight = MyProject.Forms.FrmListPeso
+                Activate(weight)
+                Assert.Equal("0|0.0|39", String.Join("|", weight.LblPesoReal.Text, weight.TxtPeso.Text, weight.LblPesoOri.Text))
+                Assert.False(weight.BT_Save.Enabled)
+                weight.TxtPeso.Text = "41.5"
+                weight.BT_Save.PerformClick()
+                Assert.Equal({"El peso para este pedido es: 41.5 KG"}, Said)
+                Assert.Equal({"500" & vbTab & "0001" & vbTab & "SILLA" & vbTab & "4" & vbTab & "18" & vbTab & "0002" & vbTab & "7502" & vbTab & "B100" & vbTab & "41.5" & vbTab & "1" & vbTab & "007" & vbTab & "007",
+                              "500" & vbTab & "0001" & vbTab & "MESA" & vbTab & "1" & vbTab & "12" & vbTab & "0002" & vbTab & "7503" & vbTab & "B200" & vbTab & "41.5" & vbTab & "0.8" & vbTab & "007" & vbTab & "007",
+                              "500" & vbTab & "0003" & vbTab & "SILLA" & vbTab & "2" & vbTab & "9" & vbTab & "0003" & vbTab & "7502" & vbTab & "B100" & vbTab & "41.5" & vbTab & "0.5" & vbTab & "0" & vbTab & "007"},
+                             File.ReadAllLines(export))
+                Assert.True(MyProject.Forms.FrmListPedido.Visible)
+
+                OpenRange("1", "2").BtFin.PerformClick()
+                Activate(weight)
+                Assert.Equal("41.5", weight.LblPesoReal.Text)
+                weight.TxtPeso.Text = "42"
+                weight.BT_Save.PerformClick()
+                Assert.Equal("500|42", Db.Exec("SELECT * FROM PedidoPeso"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SerialsAreStoredListedDeletedAndExported()
+        Order()
+        Dim export = Db.Casio & "PaiSeries/PS500.txt"
+        File.Delete(export)
+        Run(Sub()
+                OpenRange("1", "2").BtOk.PerformClick()
+                Dim capture = MyProject.Forms.FrmListCap
+                capture.TxtCod.Text = "7502"
+                Press(capture.TxtCod, Keys.Enter)
+                capture.TxtCant.Text = "2"
+                Press(capture.TxtCant, Keys.Enter)
+                capture.BT_SeriePais.PerformClick()
+                Dim serials = MyProject.Forms.FrmListSeriePais
+                serials.Txt_Pais.Text = "MX"
+                For Each serial In {"S1", "S2"}
+                    serials.Txt_Serie.Text = serial
+                    Press(serials.Txt_Serie, Keys.Enter)
+                Next
+                Assert.Equal("2", serials.LblIni.Text)
+                Assert.Equal({"Ha caputado el total de series para este articulo"}, Said)
+                Assert.Equal("500|0001|7502|B100|MX|S1|007" & vbLf & "500|0001|7502|B100|MX|S2|007", Db.Exec("SELECT Pedido, Bulto, Codigo, Referencia, Pais, Serie, UsuarioPDT FROM SeriePais"))
+                Assert.Equal("MX|S2", serials.DataGrid1.Item(1, 4) & "|" & serials.DataGrid1.Item(1, 5))
+
+                serials.BT_Elim.PerformClick()
+                Assert.Equal("Debe seleccionar un numero de serie de la lista", Said(1))
+                Tap(serials.DataGrid1, 0)
+                serials.BT_Elim.PerformClick()
+                Assert.Equal("S2", Db.Exec("SELECT Serie FROM SeriePais"))
+                Assert.Equal("1", serials.LblIni.Text)
+                Db.Exec("INSERT INTO SeriePais (Pedido, Codigo, Pais, Serie) VALUES ('500', '7502', 'US', 'S9')")
+                serials.BT_Act.PerformClick()
+                Assert.Equal(2, CType(serials.BS1.DataSource, DataTable).Rows.Count)
+
+                serials.BT_Regresar.PerformClick()
+                Assert.Equal("El archivo se guardo correctamente", Said.Last())
+                Dim lines = File.ReadAllLines(export)
+                Assert.Equal(2, lines.Length)
+                Assert.StartsWith("500" & vbTab & "0001" & vbTab & "7502" & vbTab & "B100" & vbTab & "MX" & vbTab & "S2" & vbTab & "007" & vbTab, lines(0))
+                Assert.True(capture.Visible)
+                capture.BT_SeriePais.PerformClick()
+                serials.BT_Regresar.PerformClick()
+                Assert.Equal("No se realizo ninguna captura", Said.Last())
             End Sub)
     End Sub
 End Class

@@ -74,6 +74,15 @@ Public Module Ui
         GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {EventArgs.Empty})
     End Sub
 
+    ''' <summary>Logs in as user 007, which opens the connections, and gives the main menu.</summary>
+    Public Function MainMenu() As BeltaLor.FrmInicio
+        Dim login = BeltaLor.My.MyProject.Forms.FrmUser
+        login.Show()
+        login.TxtUserID.Text = "7"
+        login.BtOK.PerformClick()
+        Return BeltaLor.My.MyProject.Forms.FrmInicio
+    End Function
+
     ''' <summary>A key pressed in control, as the handheld's keypad sends it.</summary>
     Public Sub Press(ByVal control As Control, ByVal key As Keys)
         control.GetType().GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {New KeyEventArgs(key)})
