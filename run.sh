@@ -21,7 +21,7 @@ dotnet build src/BeltaLor.vbproj -nologo -v q
 mkdir -p $casio/Data $casio/BackUp $casio/Pedido $casio/PaiSeries $casio/Revision/Reportes
 cp stubs/conn.ini stubs/PDT.txt $casio/
 if [ ! -f $casio/INV.sdf ]; then
-  cat stubs/server-schema.sql src/local-schema.sql stubs/server-sample.sql | sqlite3 $casio/INV.sdf >/dev/null
+  cat stubs/server-schema.sql src/local-schema.sql stubs/server-sample.sql stubs/local-sample.sql | sqlite3 $casio/INV.sdf >/dev/null
 fi
 if [ -n "${DISPLAY:-}" ]; then
   exec mono src/bin/Debug/net48/BeltaLor.exe

@@ -68,7 +68,11 @@ Public Class FrmListSeriePais
             InvTable.Columns(3).ReadOnly = True
             InvTable.Columns(4).ReadOnly = True
             InvTable.Columns(5).ReadOnly = True
+            ' The grid lets go of the old table first: Mono's DataGrid would read the new rows
+            ' through the old table's columns and stop taking taps.
+            DataGrid1.DataSource = Nothing
             BS1.DataSource = InvTable
+            DataGrid1.DataSource = BS1
         Catch ex As System.Data.RowNotInTableException
             MessageBox.Show("No Hay Datos en la base de datos")
         End Try

@@ -20,12 +20,17 @@ Public Class FrmRvCap
         Dim i As Boolean
         Dim iRows As Integer = 0
         Dim iRows2 As Integer = 0
+        ' The order's lines, then those not counted: equal counts mean nothing was counted.
+        SqlCmd = New SqlServerCe.SqlCeCommand("Select Count(*) From RvDetalle Where Pedido = @pedido", SqlConn)
+        SqlCmd.Parameters.AddWithValue("@pedido", LblPedido.Text)
         InvReader = SqlCmd.ExecuteReader
         Do While InvReader.Read
             iRows = InvReader.GetValue(0)
         Loop
         InvReader.Close()
         i = False
+        SqlCmd = New SqlServerCe.SqlCeCommand("Select Count(*) From RvDetalle Where Pedido = @pedido And CantCap Is Null", SqlConn)
+        SqlCmd.Parameters.AddWithValue("@pedido", LblPedido.Text)
         InvReader = SqlCmd.ExecuteReader
         Do While InvReader.Read
             iRows2 = InvReader.GetValue(0)
@@ -52,6 +57,8 @@ Public Class FrmRvCap
                 Else
                     Dim i As Boolean
                     i = False
+                    USqlCmd = New SqlServerCe.SqlCeCommand("Select Pedido, Referencia, CantSist, M3U, KGU, COALESCE(CantCap, 0), COALESCE(KG, 0), COALESCE(M3, 0), Descripcion, Codigo From RvDetalle Where Pedido = @pedido", SqlConn)
+                    USqlCmd.Parameters.AddWithValue("@pedido", LblPedido.Text)
                     RevReader = USqlCmd.ExecuteReader
                     Do While RevReader.Read()
                         ' Only rows for the order on screen and the code found by Busqueda are
@@ -71,6 +78,12 @@ Public Class FrmRvCap
                                 M3 = CDbl(LblM3.Text) * Cant
                                 Kg = CDbl(LblKG.Text) * Cant
 
+                                SqlCmd = New SqlServerCe.SqlCeCommand("Update RvDetalle Set CantCap = @cant, KG = @kg, M3 = @m3 Where Pedido = @pedido And Codigo = @codigo", SqlConn)
+                                SqlCmd.Parameters.AddWithValue("@cant", Cant)
+                                SqlCmd.Parameters.AddWithValue("@kg", Kg)
+                                SqlCmd.Parameters.AddWithValue("@m3", M3)
+                                SqlCmd.Parameters.AddWithValue("@pedido", LblPedido.Text)
+                                SqlCmd.Parameters.AddWithValue("@codigo", LblCod.Text)
                                 RevAdap = New SqlServerCe.SqlCeDataAdapter(SqlCmd)
                                 Dim Revupd = New SqlServerCe.SqlCeCommandBuilder(RevAdap)
                                 Dim Revtbl = New DataTable()
@@ -90,6 +103,12 @@ Public Class FrmRvCap
                                 M3 = CDbl(LblM3.Text) * Cant
                                 Kg = CDbl(LblKG.Text) * Cant
 
+                                SqlCmd = New SqlServerCe.SqlCeCommand("Update RvDetalle Set CantCap = @cant, KG = @kg, M3 = @m3 Where Pedido = @pedido And Codigo = @codigo", SqlConn)
+                                SqlCmd.Parameters.AddWithValue("@cant", Cant)
+                                SqlCmd.Parameters.AddWithValue("@kg", Kg)
+                                SqlCmd.Parameters.AddWithValue("@m3", M3)
+                                SqlCmd.Parameters.AddWithValue("@pedido", LblPedido.Text)
+                                SqlCmd.Parameters.AddWithValue("@codigo", LblCod.Text)
                                 RevAdap = New SqlServerCe.SqlCeDataAdapter(SqlCmd)
                                 Dim Revupd = New SqlServerCe.SqlCeCommandBuilder(RevAdap)
                                 Dim Revtbl = New DataTable()
@@ -123,6 +142,8 @@ Public Class FrmRvCap
     Private Sub Busqueda()
         Dim i As Boolean
         i = False
+        RSqlCmd = New SqlServerCe.SqlCeCommand("Select Codigo, Referencia, M3U, KGU, CantSist, CantCap From RvDetalle Where Pedido = @pedido", SqlConn)
+        RSqlCmd.Parameters.AddWithValue("@pedido", LblPedido.Text)
         RevReader = RSqlCmd.ExecuteReader
         Do While RevReader.Read
             ' A scan may match either the code column or the reference column. If several rows
@@ -182,6 +203,8 @@ Public Class FrmRvCap
         MiArchivo.WriteLine("No. Pedido" & vbTab & "Referencia" & vbTab & "Codigo       " & vbTab & "Cantidad Sist." & vbTab & "Cantidad Cap." & vbTab & "Peso    " & vbTab & "M3     ")
         Dim i As Boolean
         i = False
+        SqlCmd = New SqlServerCe.SqlCeCommand("Select Pedido, Referencia, CantSist, M3U, KGU, COALESCE(CantCap, 0), COALESCE(KG, 0), COALESCE(M3, 0), Descripcion, Codigo From RvDetalle Where Pedido = @pedido", SqlConn)
+        SqlCmd.Parameters.AddWithValue("@pedido", LblPedido.Text)
         InvReader = SqlCmd.ExecuteReader
         Do While InvReader.Read
             ' Mid pads or cuts a column to a fixed width, so "A12" becomes "A12" plus seven spaces

@@ -10,6 +10,9 @@ Public Class FrmRvCon
     End Sub
     Private Sub Listar()
         Try
+            SqlCmd = New SqlCeCommand("Select Codigo, Referencia, CantSist, COALESCE(CantCap, 0) As CantCap From RvDetalle Where Pedido = @pedido", SqlConn)
+            SqlCmd.Parameters.AddWithValue("@pedido", LblPedido.Text)
+            InvAdap = New SqlCeDataAdapter(SqlCmd)
             Dim InvBuild As New SqlCeCommandBuilder(InvAdap)
             ' A new table each call replaces the previous rows instead of appending to them.
             Dim InvTable As New DataTable
@@ -34,6 +37,9 @@ Public Class FrmRvCon
     End Sub
     Private Sub Diferencia()
         Try
+            SqlCmd = New SqlCeCommand("Select Codigo, Referencia, CantSist, COALESCE(CantCap, 0) As CantCap From RvDetalle Where Pedido = @pedido And COALESCE(CantCap, 0) <> CantSist", SqlConn)
+            SqlCmd.Parameters.AddWithValue("@pedido", LblPedido.Text)
+            InvAdap = New SqlCeDataAdapter(SqlCmd)
             Dim InvBuild As New SqlCeCommandBuilder(InvAdap)
             Dim InvTable As New DataTable
             InvTable.Locale = CultureInfo.InvariantCulture
@@ -53,6 +59,9 @@ Public Class FrmRvCon
     End Sub
     Private Sub Capturado()
         Try
+            SqlCmd = New SqlCeCommand("Select Codigo, Referencia, CantSist, COALESCE(CantCap, 0) As CantCap From RvDetalle Where Pedido = @pedido And CantCap Is Not Null", SqlConn)
+            SqlCmd.Parameters.AddWithValue("@pedido", LblPedido.Text)
+            InvAdap = New SqlCeDataAdapter(SqlCmd)
             Dim InvBuild As New SqlCeCommandBuilder(InvAdap)
             Dim InvTable As New DataTable
             InvTable.Locale = CultureInfo.InvariantCulture

@@ -115,6 +115,8 @@ Public Class FrmRvMain
                 Repote.WriteLine("No. Pedido" & ControlChars.Tab & "Referencia" & ControlChars.Tab & "Codigo       " & ControlChars.Tab & "Cantidad Sist." & ControlChars.Tab & "Cantidad Cap." & ControlChars.Tab & "Peso    " & ControlChars.Tab & "M3     ")
                 Dim EXISTS As Boolean
                 EXISTS = False
+                SqlCmd = New SqlCeCommand("Select Pedido, Referencia, Codigo, CantSist, M3U, KGU, COALESCE(CantCap, 0), COALESCE(KG, 0), COALESCE(M3, 0) From RvDetalle Where Pedido = @pedido", SqlConn)
+                SqlCmd.Parameters.AddWithValue("@pedido", TxtPedido.Text)
                 InvReader = SqlCmd.ExecuteReader()
                 Do While InvReader.Read()
                     ' Columns 3 and 6 hold the system and counted quantities as text; columns 4
@@ -149,6 +151,7 @@ Public Class FrmRvMain
         Dim InvTab As DataTable
 
         Try
+            InvAdap = New SqlCeDataAdapter(New SqlCeCommand("Select Pedido, Cliente, Pais From RvPedido", SqlConn))
             Dim Cb As New SqlCeCommandBuilder(InvAdap)
             InvTab = New DataTable
             InvTab.Locale = CultureInfo.InvariantCulture
@@ -161,7 +164,11 @@ Public Class FrmRvMain
             InvTab.Columns(1).ReadOnly = True
             InvTab.Columns(2).ReadOnly = True
 
+            ' The grid lets go of the old table first: Mono's DataGrid would read the new rows
+            ' through the old table's columns and stop taking taps.
+            DataGrid1.DataSource = Nothing
             BSList.DataSource = InvTab
+            DataGrid1.DataSource = BSList
 
         Catch ex As RowNotInTableException
             MessageBox.Show("No Hay Datos en la base de datos")
@@ -188,6 +195,7 @@ Public Class FrmRvMain
 
     Private Sub Iniciar()
 
+        SqlCmd = New SqlCeCommand("Select Clave, Valor From RvActualiza", SqlConn)
         InvReader = SqlCmd.ExecuteReader()
 
         Do While InvReader.Read()
@@ -203,6 +211,7 @@ Public Class FrmRvMain
 
         ' Every row overwrites the selection, so the last row read becomes the preselected order.
         ' With no rows, TxtPedido stays empty and the action buttons do nothing.
+        SqlCmd = New SqlCeCommand("Select Pedido, Cliente, Pais From RvPedido", SqlConn)
         InvReader = SqlCmd.ExecuteReader()
         Do While InvReader.Read()
 

@@ -1,0 +1,7 @@
+-- Sample rows (made up) for the handheld's review tables, which the synchronisation fills on the device.
+INSERT INTO RvActualiza VALUES ('01', '15/12/2026 07:30');
+INSERT INTO RvPedido VALUES ('7001', 'MUEBLES DEL NORTE SA', 'MEXICO');
+INSERT INTO RvPedido VALUES ('7002', 'CASA Y JARDIN', 'GUATEMALA');
+INSERT INTO RvDetalle VALUES ('7001', 'B100', 10, 0.25, 4.5, NULL, NULL, NULL, 'SILLA PLEGABLE', '7502000000100');
+INSERT INTO RvDetalle VALUES ('7001', 'B200', 2, 0.8, 12, NULL, NULL, NULL, 'MESA PLEGABLE', '7502000000200');
+INSERT INTO RvDetalle VALUES ('7002', 'B300', 6, 0.1, 0.5, NULL, NULL, NULL, 'COJIN', '7502000000300');
