@@ -8,7 +8,7 @@ export MONO_IOMAP=all
 
 if [ "${1:-}" = test ]; then
   dotnet build tests/BeltaLor.Tests.vbproj -nologo -v q
-  runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
+  runner=$(ls "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
   # The tests make their own INV.sdf in the handheld's folder; the one there is kept aside meanwhile.
   mkdir -p $casio/keep
   for f in INV.sdf INV.sdf-wal INV.sdf-shm; do [ -f $casio/$f ] && mv $casio/$f $casio/keep/; done

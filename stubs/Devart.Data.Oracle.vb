@@ -3,7 +3,6 @@
 ' User Id, so that COMP01.X, Comp01.x and unqualified names all find its tables.
 ' The SQL is run as given, with one translation: a UNION branch that holds "AND rownum = '1'"
 ' loses that condition and is wrapped as SELECT * FROM (branch LIMIT 1), which keeps its first row.
-Imports System.Data.Common
 Imports System.Text.RegularExpressions
 Imports SqliteStandIn
 
@@ -15,15 +14,13 @@ Namespace Devart.Data.Oracle
 
     Public Class OracleConnection
         Inherits StandInConnection
-        Private ReadOnly connectionString As String
 
         Public Sub New(ByVal connectionString As String)
-            Me.connectionString = connectionString
+            MyBase.New(connectionString)
         End Sub
 
         Public Sub Open()
-            Dim settings As New DbConnectionStringBuilder() With {.ConnectionString = connectionString}
-            OpenLite(CStr(settings("Data Source")), CStr(settings("User Id")))
+            OpenLite(Setting("Data Source"), Setting("User Id"))
         End Sub
     End Class
 

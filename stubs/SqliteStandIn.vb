@@ -2,6 +2,7 @@
 ' (not the real libraries): statements run on a SQLite file through Mono.Data.Sqlite.
 ' A reader is handed out over rows already read into a DataTable, so that no open reader keeps
 ' a SQLite statement, and with it a lock, alive.
+Imports System.Data.Common
 Imports System.Globalization
 Imports System.IO
 Imports Mono.Data.Sqlite
@@ -10,6 +11,15 @@ Namespace SqliteStandIn
 
     Public MustInherit Class StandInConnection
         Protected Friend Lite As SqliteConnection
+        Private ReadOnly settings As New DbConnectionStringBuilder()
+
+        Protected Sub New(ByVal connectionString As String)
+            settings.ConnectionString = connectionString
+        End Sub
+
+        Protected Function Setting(ByVal key As String) As String
+            Return If(settings.ContainsKey(key), CStr(settings(key)), "")
+        End Function
 
         Public ReadOnly Property State As ConnectionState
             Get

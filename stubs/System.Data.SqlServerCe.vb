@@ -1,21 +1,18 @@
 ' Stand-in for SQL Server Compact, the handheld's local database engine (not the real library):
 ' the database named by the connection string's Data Source is a SQLite file ("\" turned into "/").
-Imports System.Data.Common
 Imports SqliteStandIn
 
 Namespace System.Data.SqlServerCe
 
     Public Class SqlCeConnection
         Inherits StandInConnection
-        Private ReadOnly connectionString As String
 
         Public Sub New(ByVal connectionString As String)
-            Me.connectionString = connectionString
+            MyBase.New(connectionString)
         End Sub
 
         Public Sub Open()
-            Dim settings As New DbConnectionStringBuilder() With {.ConnectionString = connectionString}
-            OpenLite(CStr(settings("Data Source")), "")
+            OpenLite(Setting("Data Source"), "")
         End Sub
     End Class
 
