@@ -23,8 +23,14 @@ cp stubs/conn.ini stubs/PDT.txt $casio/
 if [ ! -f $casio/INV.sdf ]; then
   cat stubs/server-schema.sql src/local-schema.sql stubs/server-sample.sql stubs/local-sample.sql | sqlite3 $casio/INV.sdf >/dev/null
 fi
+# The screens are laid out for Tahoma; Wine's (Debian's fonts-wine) has its metrics.
+if [ -d /usr/share/wine/fonts ]; then
+  mkdir -p ~/.local/share/fonts && ln -sfn /usr/share/wine/fonts ~/.local/share/fonts/wine
+fi
 if [ -n "${DISPLAY:-}" ]; then
   exec mono src/bin/Debug/net48/BeltaLor.exe
 else
-  exec xvfb-run -a mono src/bin/Debug/net48/BeltaLor.exe
+  # A window manager activates each screen as it is shown, as the handheld does: the screens load
+  # their lists on Activated.
+  exec xvfb-run -a bash -c 'matchbox-window-manager -use_titlebar no & exec mono src/bin/Debug/net48/BeltaLor.exe'
 fi
