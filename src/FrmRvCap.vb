@@ -78,12 +78,7 @@ Public Class FrmRvCap
                                 M3 = CDbl(LblM3.Text) * Cant
                                 Kg = CDbl(LblKG.Text) * Cant
 
-                                SqlCmd = New SqlServerCe.SqlCeCommand("Update RvDetalle Set CantCap = @cant, KG = @kg, M3 = @m3 Where Pedido = @pedido And Codigo = @codigo", SqlConn)
-                                SqlCmd.Parameters.AddWithValue("@cant", Cant)
-                                SqlCmd.Parameters.AddWithValue("@kg", Kg)
-                                SqlCmd.Parameters.AddWithValue("@m3", M3)
-                                SqlCmd.Parameters.AddWithValue("@pedido", LblPedido.Text)
-                                SqlCmd.Parameters.AddWithValue("@codigo", LblCod.Text)
+                                CrearActualizacion()
                                 RevAdap = New SqlServerCe.SqlCeDataAdapter(SqlCmd)
                                 Dim Revupd = New SqlServerCe.SqlCeCommandBuilder(RevAdap)
                                 Dim Revtbl = New DataTable()
@@ -103,12 +98,7 @@ Public Class FrmRvCap
                                 M3 = CDbl(LblM3.Text) * Cant
                                 Kg = CDbl(LblKG.Text) * Cant
 
-                                SqlCmd = New SqlServerCe.SqlCeCommand("Update RvDetalle Set CantCap = @cant, KG = @kg, M3 = @m3 Where Pedido = @pedido And Codigo = @codigo", SqlConn)
-                                SqlCmd.Parameters.AddWithValue("@cant", Cant)
-                                SqlCmd.Parameters.AddWithValue("@kg", Kg)
-                                SqlCmd.Parameters.AddWithValue("@m3", M3)
-                                SqlCmd.Parameters.AddWithValue("@pedido", LblPedido.Text)
-                                SqlCmd.Parameters.AddWithValue("@codigo", LblCod.Text)
+                                CrearActualizacion()
                                 RevAdap = New SqlServerCe.SqlCeDataAdapter(SqlCmd)
                                 Dim Revupd = New SqlServerCe.SqlCeCommandBuilder(RevAdap)
                                 Dim Revtbl = New DataTable()
@@ -134,6 +124,18 @@ Public Class FrmRvCap
                 TxtCant.Text = ""
             End If
         End If
+    End Sub
+
+    ''' <summary>
+    ''' The update that stores the counted total Cant with its KG and M3 for the code on screen.
+    ''' </summary>
+    Private Sub CrearActualizacion()
+        SqlCmd = New SqlServerCe.SqlCeCommand("Update RvDetalle Set CantCap = @cant, KG = @kg, M3 = @m3 Where Pedido = @pedido And Codigo = @codigo", SqlConn)
+        SqlCmd.Parameters.AddWithValue("@cant", Cant)
+        SqlCmd.Parameters.AddWithValue("@kg", Kg)
+        SqlCmd.Parameters.AddWithValue("@m3", M3)
+        SqlCmd.Parameters.AddWithValue("@pedido", LblPedido.Text)
+        SqlCmd.Parameters.AddWithValue("@codigo", LblCod.Text)
     End Sub
 
     Private Sub TxtCant_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtCant.TextChanged
