@@ -12,7 +12,7 @@ if [ "${1:-}" = test ]; then
   # The tests make their own INV.sdf in the handheld's folder; the one there is kept aside meanwhile.
   mkdir -p $casio/keep
   for f in INV.sdf INV.sdf-wal INV.sdf-shm; do [ -f $casio/$f ] && mv $casio/$f $casio/keep/; done
-  trap 'rm -f $casio/INV.sdf*; mv $casio/keep/* $casio/ 2>/dev/null; rmdir $casio/keep' EXIT
+  trap 'rm -f $casio/INV.sdf*; mv $casio/keep/* $casio/ 2>/dev/null || true; rmdir $casio/keep' EXIT
   xvfb-run -a mono --debug "$runner" tests/bin/Debug/net48/BeltaLor.Tests.dll
   exit
 fi
