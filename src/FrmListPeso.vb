@@ -6,6 +6,8 @@ Imports Devart.Data.Oracle
 Imports System.Data.SqlServerCe
 Imports System.IO
 Public Class FrmListPeso
+    ' The weight stored for the order, which GuardarPeso and mostrarpeso both look up.
+    Private Const PesoPedido As String = "Select Pedido, Peso From PedidoPeso Where Pedido = @pedido"
 
 #Region "BOTON CANCELAR `y SALIR"
     Private Sub BT_Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_Cancel.Click
@@ -147,7 +149,7 @@ Public Class FrmListPeso
     Private Sub GuardarPeso()
         Try
             Dim encontrado As Boolean = False
-            SqlCmd = New SqlCeCommand("Select Pedido, Peso From PedidoPeso Where Pedido = @pedido", SqlConn)
+            SqlCmd = New SqlCeCommand(PesoPedido, SqlConn)
             SqlCmd.Parameters.AddWithValue("@pedido", LblPedido.Text)
             ListReader = SqlCmd.ExecuteReader()
             While ListReader.Read()
@@ -190,7 +192,7 @@ Public Class FrmListPeso
     Private Sub mostrarpeso()
         Try
             Dim encontrado As Boolean = False
-            SqlCmd = New SqlCeCommand("Select Pedido, Peso From PedidoPeso Where Pedido = @pedido", SqlConn)
+            SqlCmd = New SqlCeCommand(PesoPedido, SqlConn)
             SqlCmd.Parameters.AddWithValue("@pedido", LblPedido.Text)
             ListReader = SqlCmd.ExecuteReader()
             While ListReader.Read()

@@ -4,6 +4,8 @@ Public Class FrmRvCap
     Dim Cant As Integer
     Dim iDif As Integer
     Dim M3, Kg
+    ' The order's lines, uncounted ones as 0, in the column order both readers take them.
+    Private Const LineasPedido As String = "Select Pedido, Referencia, CantSist, M3U, KGU, COALESCE(CantCap, 0), COALESCE(KG, 0), COALESCE(M3, 0), Descripcion, Codigo From RvDetalle Where Pedido = @pedido"
 
     Private Sub FrmRvCap_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
     End Sub
@@ -57,7 +59,7 @@ Public Class FrmRvCap
                 Else
                     Dim i As Boolean
                     i = False
-                    USqlCmd = New SqlServerCe.SqlCeCommand("Select Pedido, Referencia, CantSist, M3U, KGU, COALESCE(CantCap, 0), COALESCE(KG, 0), COALESCE(M3, 0), Descripcion, Codigo From RvDetalle Where Pedido = @pedido", SqlConn)
+                    USqlCmd = New SqlServerCe.SqlCeCommand(LineasPedido, SqlConn)
                     USqlCmd.Parameters.AddWithValue("@pedido", LblPedido.Text)
                     RevReader = USqlCmd.ExecuteReader
                     Do While RevReader.Read()
@@ -205,7 +207,7 @@ Public Class FrmRvCap
         MiArchivo.WriteLine("No. Pedido" & vbTab & "Referencia" & vbTab & "Codigo       " & vbTab & "Cantidad Sist." & vbTab & "Cantidad Cap." & vbTab & "Peso    " & vbTab & "M3     ")
         Dim i As Boolean
         i = False
-        SqlCmd = New SqlServerCe.SqlCeCommand("Select Pedido, Referencia, CantSist, M3U, KGU, COALESCE(CantCap, 0), COALESCE(KG, 0), COALESCE(M3, 0), Descripcion, Codigo From RvDetalle Where Pedido = @pedido", SqlConn)
+        SqlCmd = New SqlServerCe.SqlCeCommand(LineasPedido, SqlConn)
         SqlCmd.Parameters.AddWithValue("@pedido", LblPedido.Text)
         InvReader = SqlCmd.ExecuteReader
         Do While InvReader.Read
