@@ -19,15 +19,16 @@ Public Class FrmInicio
 
     Private Sub BT_Lista_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_Lista.Click
 
-        ' Both branches open the packing list the same way; a numeric sVer other than 0 or 1
-        ' leaves this menu showing and nothing opens.
-        If sVer = 0 Or sVer = "" Then
+        ' Both branches open the packing list the same way; any sVer other than empty, 0 or 1
+        ' leaves this menu showing and nothing opens. Text that is not a number is not compared
+        ' as one.
+        If sVer = "" OrElse IsNumeric(sVer) AndAlso sVer = 0 Then
             FrmListPedido.Show()
             FrmListPedido.LblUserID.Text = LblUserID.Text
             FrmListPedido.TxtPedido.Text = ""
             FrmListPedido.TxtPedido.Focus()
             Me.Hide()
-        ElseIf sVer = 1 Then
+        ElseIf IsNumeric(sVer) AndAlso sVer = 1 Then
             FrmListPedido.Show()
             FrmListPedido.LblUserID.Text = LblUserID.Text
             FrmListPedido.TxtPedido.Text = ""
@@ -42,6 +43,7 @@ Public Class FrmInicio
         Try
             objReader = New StreamReader("\Application\Casio\PDT.txt")
             LblPDT.Text = objReader.ReadLine()
+            objReader.Close()
         Catch ex As Exception
             ' A missing or unreadable device file still lets the menu load, showing "Error".
             LblPDT.Text = "Error"
@@ -69,6 +71,7 @@ Public Class FrmInicio
         Catch ex As Exception
             ' Resets the cursor on failure too, so the wait cursor does not stay.
             Cursor.Current = Cursors.Default
+            If OraReader IsNot Nothing Then OraReader.Close()
             MsgBox("Busqueda Info:" & ex.Message.ToString)
         End Try
     End Sub

@@ -28,9 +28,9 @@ Public Class FrmUser
         End If
 
         If TxtUserID.Text <> "" Then
-            ' Clearing non-numeric text fires TextChanged again with empty text, which disables
+            ' Clearing text with anything but digits fires TextChanged again with empty text, which disables
             ' both buttons.
-            If Not IsNumeric(TxtUserID.Text) Then
+            If TxtUserID.Text Like "*[!0-9]*" Then
                 TxtUserID.Text = ""
             End If
             BtCancel.Enabled = True
@@ -62,8 +62,9 @@ Public Class FrmUser
     End Sub
 
     Private Sub BtOK_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles BtOK.KeyDown
-        ' Any key on the focused button submits the text as it stands, without padding again.
+        ' Any key on the focused button submits the text, padded as Enter in the box pads it.
         If TxtUserID.Text <> "" Then
+            IdCompleted()
             FrmInicio.LblUserID.Text = TxtUserID.Text
             FrmInicio.Show()
             Me.Hide()

@@ -19,6 +19,11 @@ Public Class StartTests
 
                 MyProject.Forms.FrmInicio.BtChange.PerformClick()
                 Assert.True(login.Visible)
+                ' A key on OK reached without Enter in the box pads the ID too.
+                login.TxtUserID.Text = "5"
+                Press(login.BtOK, Keys.Tab)
+                Assert.Equal("005", MyProject.Forms.FrmInicio.LblUserID.Text)
+                MyProject.Forms.FrmInicio.BtChange.PerformClick()
                 login.TxtUserID.Text = "999"
                 login.BtCancel.PerformClick()
                 Assert.True(login.IsDisposed)
@@ -52,6 +57,16 @@ Public Class StartTests
                 menu.Show()
                 menu.BtChange.PerformClick()
                 Assert.True(MyProject.Forms.FrmUser.Visible)
+
+                ' A blank version opens the packing list; text that is no number opens nothing.
+                For Each version In {" ", "X"}
+                    Db.Exec("UPDATE VERSIONSWITCH SET Estado = '" & version & "'")
+                    MyProject.Forms.FrmListPedido.Hide()
+                    MyProject.Forms.FrmInicio = Nothing
+                    MyProject.Forms.FrmInicio.Show()
+                    MyProject.Forms.FrmInicio.BT_Lista.PerformClick()
+                    Assert.Equal(version = " ", MyProject.Forms.FrmListPedido.Visible)
+                Next
             End Sub)
     End Sub
 End Class
