@@ -54,9 +54,11 @@ Public Class FrmInvCap
 
 
             Codigo = False
+            ' Each row is compared with the code as typed, which a match below replaces on screen.
+            Dim Escrito As String = TxtCod.Text
             InvReader = SqlCmd.ExecuteReader
             Do While InvReader.Read()
-                If TxtCod.Text = Trim(InvReader.GetString(0)) Then
+                If Escrito = Trim(InvReader.GetString(0)) Then
                     Codigo = True
                     LblRef.Text = Trim(InvReader.GetString(0))
                     LblDescrip.Text = Trim(InvReader.GetString(1))

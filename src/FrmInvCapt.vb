@@ -74,6 +74,7 @@ Public Class FrmInvCapt
             Cursor.Current = Cursors.Default
         Catch ex As Exception
             Cursor.Current = Cursors.Default
+            If OraReader IsNot Nothing Then OraReader.Close()
             MsgBox("Busqueda Info:" + ex.Message.ToString)
         End Try
     End Sub
@@ -155,6 +156,7 @@ Public Class FrmInvCapt
             Cursor.Current = Cursors.Default
         Catch ex As Exception
             Cursor.Current = Cursors.Default
+            If OraReader IsNot Nothing Then OraReader.Close()
             MsgBox("Acumulado:" + ex.Message.ToString)
         End Try
     End Sub
@@ -173,9 +175,8 @@ Public Class FrmInvCapt
 
             Dim bExitencia As Boolean = False
 
-            ' Only a row with a nonzero stored count is updated; a stored count of 0 leads to an
-            ' insert instead.
-            If iID <> 0 And Acu <> 0 Then
+            ' A stored row is updated, whatever its count; with none (iID 0) a row is inserted.
+            If iID <> 0 Then
                 ' Example: stored 12 plus an entry of 2.6 gives 14.6, saved as 15.
                 Total = CInt(Acu + CDbl(TxtCant.Text))
                 OraCmd2 = New OracleCommand("UpDate COMP01.INVDATA Set CANTIDAD = :pCant, USERID = :pUser, PDT = :pPdt Where ID = :pId", OraConn)

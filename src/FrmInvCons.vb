@@ -81,9 +81,10 @@ Public Class FrmInvCons
             DataGrid1.Enabled = True
             numeroR = 0
 
-            ' This count covers every row of INVDATA, not only this inventory and location, so the
-            ' grid is disabled only when the whole table is empty.
-            OraCmd = New OracleCommand("Select Count(*) from COMP01.INVDATA", OraConn)
+            ' The count covers this inventory and location, so an empty location disables the grid.
+            OraCmd = New OracleCommand("Select Count(*) from COMP01.INVDATA where IDINV = :IDINV and IDUBICA = :IDUBICA", OraConn)
+            OraCmd.Parameters.AddWithValue("IDINV", If(strINVID, String.Empty))
+            OraCmd.Parameters.AddWithValue("IDUBICA", If(strUBICAID, String.Empty))
             OraReader = OraCmd.ExecuteReader()
 
             While OraReader.Read()
@@ -97,7 +98,9 @@ Public Class FrmInvCons
         Catch ex As RowNotInTableException
             Cursor.Current = Cursors.Default
             MessageBox.Show("No Hay Datos en la base de datos")
-
+        Catch ex As Exception
+            Cursor.Current = Cursors.Default
+            MsgBox("Listar:" & ex.Message.ToString)
         End Try
 
 

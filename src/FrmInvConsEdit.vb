@@ -54,17 +54,22 @@ Public Class FrmInvConsEdit
     Private Sub BtElim_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtElim.Click
         quest = MsgBox("¿Esta seguro de eliminar este registro? - " & LblRef.Text, MsgBoxStyle.YesNo) 'echo= 6; no = 7
         If quest = vbYes Then
-            OraCmd2 = New OracleCommand("Delete From COMP01.INVDATA Where ID = :pId", OraConn)
-            OraCmd2.Parameters.AddWithValue("pId", strID)
-            OraAdapter = New OracleDataAdapter(OraCmd2)
-            Dim cmdb As OracleCommandBuilder = New OracleCommandBuilder(OraAdapter)
-            Dim dt As New DataTable
-            dt.Locale = System.Globalization.CultureInfo.InvariantCulture
-            OraAdapter.Fill(dt)
-            MsgBox("Se ha eliminado el registro correctamente", MsgBoxStyle.Information)
-            FrmInvCons.Show()
-            FrmInvCons.Datos()
-            Me.Hide()
+            Try
+                OraCmd2 = New OracleCommand("Delete From COMP01.INVDATA Where ID = :pId", OraConn)
+                OraCmd2.Parameters.AddWithValue("pId", strID)
+                OraAdapter = New OracleDataAdapter(OraCmd2)
+                Dim cmdb As OracleCommandBuilder = New OracleCommandBuilder(OraAdapter)
+                Dim dt As New DataTable
+                dt.Locale = System.Globalization.CultureInfo.InvariantCulture
+                OraAdapter.Fill(dt)
+                MsgBox("Se ha eliminado el registro correctamente", MsgBoxStyle.Information)
+                FrmInvCons.Show()
+                FrmInvCons.Datos()
+                Me.Hide()
+            Catch ex As Exception
+                ' As in Save, the form stays open on error.
+                MsgBox("Eliminar:" & ex.Message.ToString)
+            End Try
         ElseIf quest = vbNo Then
             TxtCant.SelectAll()
             TxtCant.Focus()

@@ -20,7 +20,7 @@ Public Class FrmInvList
             If LblBarra.Text = "" Then
                 FrmInvCap.TxtCod.Text = TxtCod.Text
             Else
-                ' A barcode taken from a picked grid row wins over the typed code.
+                ' A barcode taken from a picked grid row wins over the code the pick set.
                 FrmInvCap.TxtCod.Text = LblBarra.Text
             End If
             FrmInvCap.TxtCod.Focus()
@@ -79,9 +79,9 @@ Public Class FrmInvList
             BSList.DataSource = TablaInv
 
         Catch ex As System.Data.RowNotInTableException
-            ' Any other exception from the fill is not caught here.
             System.Windows.Forms.MessageBox.Show("No Hay Datos en la base de datos")
-
+        Catch ex As Exception
+            MsgBox("Buscar:" & ex.Message.ToString)
         End Try
     End Sub
 
@@ -102,7 +102,8 @@ Public Class FrmInvList
 
         Catch ex As System.Data.RowNotInTableException
             System.Windows.Forms.MessageBox.Show("No Hay Datos en la base de datos")
-
+        Catch ex As Exception
+            MsgBox("Listar:" & ex.Message.ToString)
         End Try
 
     End Sub
@@ -121,13 +122,23 @@ Public Class FrmInvList
 
     Private Sub DataGrid1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DataGrid1.MouseUp
 
-        Dim i As Long
-        i = DataGrid1.CurrentRowIndex
+        Try
+            Dim i As Long
+            i = DataGrid1.CurrentRowIndex
 
-        ' Column 0 supplies the code and column 2 the barcode that Button1 later hands back.
-        TxtCod.Text = Trim(DataGrid1.Item(CInt(i), 0))
-        LblBarra.Text = Trim(DataGrid1.Item(CInt(i), 2))
+            ' Column 0 supplies the code and column 2 the barcode that Button1 later hands back.
+            ' With no current row the read throws and the tap is ignored.
+            TxtCod.Text = Trim(DataGrid1.Item(CInt(i), 0))
+            LblBarra.Text = Trim(DataGrid1.Item(CInt(i), 2))
+        Catch ex As Exception
+        End Try
+    End Sub
 
+    ''' <summary>
+    ''' A typed code drops the barcode of an earlier pick; a pick sets the code, then the barcode.
+    ''' </summary>
+    Private Sub TxtCod_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtCod.TextChanged
+        LblBarra.Text = ""
     End Sub
 
     Private Sub FrmList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load

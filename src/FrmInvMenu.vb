@@ -67,7 +67,7 @@ Public Class FrmInvMenu
             '-Le quitamos el permiso de escritura a las columnas
             tSource.Columns(0).ReadOnly = True
             tSource.Columns(1).ReadOnly = True
-            tSource.Columns(1).ReadOnly = True
+            tSource.Columns(2).ReadOnly = True
 
             Me.DataGrid1.TableStyles.Clear()
             BS1.DataSource = tSource
@@ -118,9 +118,12 @@ Public Class FrmInvMenu
             '* Cambia el cursor
             Cursor.Current = Cursors.Default
         Catch ex As Data.RowNotInTableException
-            ' Only this exception type is caught, so the cursor reset above is repeated here.
+            ' A failure skips the cursor reset above, so each catch repeats it.
             Cursor.Current = Cursors.Default
             MessageBox.Show("No Hay Datos en la base de datos")
+        Catch ex As Exception
+            Cursor.Current = Cursors.Default
+            MsgBox("Listar:" & ex.Message.ToString)
         End Try
     End Sub
 

@@ -17,9 +17,9 @@ Public Class FrmInvUbi
 
     Private Sub BtIng_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtIng.Click
 
-        ' ubicaID is an Integer, so this tests for nonzero. A grid pick sets it; typed text leaves
-        ' it zero and goes through verificar first.
-        If ubicaID <> Nothing Then
+        ' ubicaID is an Integer, so this tests for nonzero. A grid pick sets it and ubica; typed
+        ' text, or a picked name edited since, goes through verificar first.
+        If ubicaID <> Nothing And txtUbica.Text = ubica Then
             Entrar()
         Else
             verificar()
@@ -96,7 +96,7 @@ Public Class FrmInvUbi
                 End If
             End If
         Catch ex As Exception
-
+            MsgBox("Verificar:" & ex.Message.ToString)
         End Try
 
     End Sub
@@ -135,7 +135,7 @@ Public Class FrmInvUbi
 
     ''' <summary>
     ''' When the query returns no row, ubicaID keeps its prior value, and that value is what
-    ''' FrmInvCapt receives.
+    ''' FrmInvCapt receives. A failed query is shown and opens nothing.
     ''' </summary>
     Private Sub Entrar()
         Try
@@ -158,6 +158,8 @@ Public Class FrmInvUbi
             End While
             OraReader.Close()
         Catch ex As Exception
+            MsgBox("Entrar:" & ex.Message.ToString)
+            Exit Sub
         End Try
 
         FrmInvCapt.LblUbi.Text = txtUbica.Text
@@ -240,6 +242,9 @@ Public Class FrmInvUbi
         Catch ex As System.Data.RowNotInTableException
             Cursor.Current = Cursors.Default
             MessageBox.Show("No Hay Datos en la base de datos")
+        Catch ex As Exception
+            Cursor.Current = Cursors.Default
+            MsgBox("Listar:" & ex.Message.ToString)
         End Try
     End Sub
 
@@ -262,6 +267,8 @@ Public Class FrmInvUbi
             ' Indexes 0 and 2 are UBICA and ID both in the table and in the grid column order
             ' built by Listar, so any change to that order must keep them there.
             valor = Trim(DataGrid1.Item(num, 0))
+            ' Entrar looks the picked location up by this name.
+            ubica = valor
             ubicaID = Trim(DataGrid1.Item(num, 2))
             ' ubicaID is set before this line. If valor is empty, TextChanged calls Datos and
             ' resets ubicaID to 0.

@@ -50,6 +50,7 @@ Public Class FrmInvUbica
             ' Only the first line is shown; a missing or unreadable file shows "Error" instead of
             ' stopping the load.
             LblPDT.Text = Objreader.ReadLine()
+            Objreader.Close()
         Catch ex As Exception
             LblPDT.Text = "Error"
         End Try

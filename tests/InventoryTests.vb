@@ -55,6 +55,15 @@ Public Class InventoryTests
                 places.BtBack.PerformClick()
                 Activate(list)
                 Assert.False(list.DataGrid1.Enabled)
+
+                ' A failing query is shown, not thrown out of Activated.
+                Db.Exec("ALTER TABLE INVID RENAME TO INVID_X")
+                Try
+                    Activate(list)
+                    Assert.StartsWith("Listar:", Said.Last())
+                Finally
+                    Db.Exec("ALTER TABLE INVID_X RENAME TO INVID")
+                End Try
             End Sub)
     End Sub
 
@@ -93,6 +102,35 @@ Public Class InventoryTests
                 Assert.True(capture.Visible)
                 Assert.Equal("10", capture.strUBICAID)
                 Assert.Equal("3", Db.Exec("SELECT COUNT(*) FROM INVUBICA"))
+
+                ' A pick enters its own location, whatever was typed before; a picked name that is
+                ' edited enters the edited one.
+                capture.Button_Salir.PerformClick()
+                Tap(places.DataGrid1, 1)
+                Assert.Equal("R-02", places.txtUbica.Text)
+                places.BtIng.PerformClick()
+                Assert.Equal("11", capture.strUBICAID)
+                capture.Button_Salir.PerformClick()
+                Tap(places.DataGrid1, 1)
+                places.txtUbica.Text = "R-01"
+                places.BtIng.PerformClick()
+                Assert.Equal("R-01|10", capture.LblUbi.Text & "|" & capture.strUBICAID)
+
+                ' Failing queries are shown, and the capture opens on none.
+                capture.Button_Salir.PerformClick()
+                Tap(places.DataGrid1, 1)
+                Db.Exec("ALTER TABLE INVUBICA RENAME TO INVUBICA_X")
+                Try
+                    Said.Clear()
+                    places.BtIng.PerformClick()
+                    places.txtUbica.Text = "R-04"
+                    places.BtIng.PerformClick()
+                    Activate(places)
+                    Assert.Equal({"Entrar:", "Verificar:", "Listar:"}, Said.Select(Function(m) m.Split(":"c)(0) & ":"))
+                    Assert.False(capture.Visible)
+                Finally
+                    Db.Exec("ALTER TABLE INVUBICA_X RENAME TO INVUBICA")
+                End Try
             End Sub)
     End Sub
 
@@ -136,6 +174,14 @@ Public Class InventoryTests
                 Assert.Equal("", capture.TxtCant.Text)
                 Assert.Equal("15", Db.Exec("SELECT CANTIDAD FROM INVDATA"))
 
+                ' A stored count of 0 is updated, not doubled by a second row.
+                Db.Exec("UPDATE INVDATA SET CANTIDAD = 0")
+                capture.TxtCod.Text = "7501"
+                Press(capture.TxtCod, Keys.Enter)
+                capture.TxtCant.Text = "4"
+                Press(capture.TxtCant, Keys.Enter)
+                Assert.Equal("4", Db.Exec("SELECT GROUP_CONCAT(CANTIDAD) FROM INVDATA"))
+
                 capture.TxtCod.Text = ""
                 Press(capture.TxtCod, Keys.Back)
                 Assert.True(places.Visible)
@@ -171,6 +217,19 @@ Public Class InventoryTests
                 Assert.Equal("2", Db.Exec("SELECT GROUP_CONCAT(ID) FROM INVDATA"))
                 Assert.True(review.Visible)
                 Assert.Equal(1, CType(review.BS1.DataSource, DataTable).Rows.Count)
+
+                ' A failing delete or list is shown; the editor stays open on the failure.
+                Tap(review.DataGrid1, 0)
+                Db.Exec("ALTER TABLE INVDATA RENAME TO INVDATA_X")
+                Try
+                    editor.BtElim.PerformClick()
+                    Assert.StartsWith("Eliminar:", Said.Last())
+                    Assert.True(editor.Visible)
+                    Activate(review)
+                    Assert.StartsWith("Listar:", Said.Last())
+                Finally
+                    Db.Exec("ALTER TABLE INVDATA_X RENAME TO INVDATA")
+                End Try
             End Sub)
     End Sub
 End Class
