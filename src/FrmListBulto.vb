@@ -37,6 +37,8 @@ Public Class FrmListBulto
     End Sub
 
     Private Sub TxtBulto_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtBulto.TextChanged
+        ' A package number holds digits only, as the range check compares the ends as numbers.
+        If TxtBulto.Text Like "*[!0-9]*" Then TxtBulto.Text = ""
         ' Fires on every edit, including the padding above; only text shorter than four characters
         ' clears the range, so a padded value keeps the end field enabled.
         If TxtBulto.Text = "" Or TxtBulto.TextLength < 4 Then
@@ -75,6 +77,7 @@ Public Class FrmListBulto
     End Sub
 
     Private Sub TxtBultoFin_TextChanged1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtBultoFin.TextChanged
+        If TxtBultoFin.Text Like "*[!0-9]*" Then TxtBultoFin.Text = ""
         If TxtBultoFin.Text = "" Or TxtBultoFin.TextLength < 4 Then
             LblPesoB.Text = ""
             BtExc.Enabled = False

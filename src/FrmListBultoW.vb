@@ -120,7 +120,7 @@ Public Class FrmListBultoW
             System.Windows.Forms.Cursor.Current = Cursors.Default
         Catch ex As Exception
             System.Windows.Forms.Cursor.Current = Cursors.Default
-            MessageBox.Show("No Hay Datos en la base de datos")
+            MsgBox("Listar: " & ex.Message.ToString())
         End Try
 
     End Sub 'Muestra los datos en el datagrid
@@ -191,6 +191,8 @@ Public Class FrmListBultoW
 
             If Pew <> "" Then
                 TxtPesoButlo.Text = Trim(DataGrid1.Item(i, 2))
+            Else
+                TxtPesoButlo.Text = ""
             End If
 
             TxtPesoButlo.SelectAll()

@@ -187,7 +187,7 @@ Public Class FrmListCap
 
                 LblURef.Text = LblRef.Text
                 LblCodigo.Text = TxtCod.Text
-                LblBult.Text = StrBulto
+                LblBult.Text = StrBulto & " - " & StrBultoFin
                 Cont += 1
             End If
             ' This shows the amount just entered, not the accumulated total.
@@ -373,6 +373,7 @@ Public Class FrmListCap
             Cursor.Current = Cursors.Default
         Catch ex As Exception
             Cursor.Current = System.Windows.Forms.Cursors.Default
+            If OraReader IsNot Nothing Then OraReader.Close()
             MsgBox("Busqueda Info:" + ex.Message.ToString)
         End Try
     End Sub
@@ -414,9 +415,9 @@ Public Class FrmListCap
                 OraConn.Open()
             End If
             Dim Exist As Boolean = False
-            ' Grouping includes Cantidad, so the query returns one row per distinct quantity.
-            ' LblAcu keeps the last one read, and shows "0" when there are none.
-            OraCmd = New OracleCommand("Select Pedido, Referencia, Cantidad From COMP01.LISTDATA Where Pedido = :pPedido And Referencia = :pReferencia Group By Pedido, Referencia, Cantidad", OraConn)
+            ' One row sums the reference's quantities over all the order's packages. LblAcu shows
+            ' it, and "0" when there is none.
+            OraCmd = New OracleCommand("Select Pedido, Referencia, Sum(Cantidad) From COMP01.LISTDATA Where Pedido = :pPedido And Referencia = :pReferencia Group By Pedido, Referencia", OraConn)
             OraCmd.Parameters.AddWithValue("pPedido", LblPedido.Text)
             OraCmd.Parameters.AddWithValue("pReferencia", LblRef.Text)
             OraReader = OraCmd.ExecuteReader()

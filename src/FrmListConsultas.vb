@@ -179,7 +179,9 @@ Public Class FrmListConsultas
             Cursor.Current = Cursors.Default
             ' Ocurrió una excepción. Mostrar el mensaje de error en la ventana de diálogo. 
             MessageBox.Show("No Hay Datos en la base de datos")
-
+        Catch ex As Exception
+            Cursor.Current = Cursors.Default
+            MsgBox("Listar:" & ex.Message.ToString)
         End Try
 
     End Sub
@@ -380,8 +382,9 @@ Public Class FrmListConsultas
         Try
             CantM3 = Me.LblM3.Text
             CantKG = Me.LblKG.Text
-            CantM3 = CantM3 * CDbl(Me.TxtCant.Text)
-            CantKG = CantKG * CDbl(Me.TxtCant.Text)
+            ' The quantity is whole, as Guardar stores it, so the totals match the stored count.
+            CantM3 = CantM3 * CInt(Me.TxtCant.Text)
+            CantKG = CantKG * CInt(Me.TxtCant.Text)
         Catch ex As Exception
             MsgBox("Error: " + ex.Message.ToString, MsgBoxStyle.Critical)
             err = 1
@@ -440,9 +443,15 @@ Public Class FrmListConsultas
             End While
 
             OraReader.Close()
+            ' A reference with no article leaves no per-unit values, so Calcular saves nothing.
+            If Not err Then
+                Me.LblM3.Text = ""
+                Me.LblKG.Text = ""
+            End If
             Cursor.Current = Cursors.Default
         Catch ex As Exception
             Cursor.Current = Cursors.Default
+            If OraReader IsNot Nothing Then OraReader.Close()
             MsgBox("Busqueda de peso: " + ex.Message.ToString)
         End Try
     End Sub
@@ -521,6 +530,7 @@ Public Class FrmListConsultas
 
         Catch ex As Exception
             Cursor.Current = Cursors.Default
+            If OraReader IsNot Nothing Then OraReader.Close()
             MsgBox("Act Peso Bulto:" + ex.Message.ToString)
         End Try
         ' This step is in its own Try so the order total is still recomputed when the package
@@ -567,6 +577,7 @@ Public Class FrmListConsultas
 
         Catch ex As Exception
             Cursor.Current = Cursors.Default
+            If OraReader IsNot Nothing Then OraReader.Close()
             MsgBox("Act Peso Bulto:" + ex.Message.ToString)
         End Try
 

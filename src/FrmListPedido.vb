@@ -83,6 +83,7 @@ Public Class FrmListPedido
         Catch ex As Exception
             ' On failure the buttons keep their previous state.
             Cursor.Current = Cursors.Default
+            If OraReader IsNot Nothing Then OraReader.Close()
             MsgBox("Busqueda Info:" & ex.Message.ToString)
         End Try
     End Sub

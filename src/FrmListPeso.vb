@@ -45,22 +45,25 @@ Public Class FrmListPeso
     Private Sub ImpSalir()
         ' False overwrites any earlier file for this order number.
         Dim archivo As New StreamWriter("\Application\Casio\Pedido\" & LblPedido.Text & ".txt", False)
-        SqlCmd = New SqlCeCommand("Select Pedido, BultoIni, BultoFin, Referencia, Codigo, Descripcion, Cantidad, KG, M3, UsuarioPDT From ListData Where Pedido = @pedido", SqlConn)
-        SqlCmd.Parameters.AddWithValue("@pedido", LblPedido.Text)
-        InvReader = SqlCmd.ExecuteReader()
-        While InvReader.Read()
-            Dim valor As String
-            ' A null column 9 is written as "0".
-            If InvReader.IsDBNull(9) Then
-                valor = "0"
-            Else
-                valor = InvReader.GetString(9)
-            End If
-            ' Tab-separated fields go in the order 0, 1, 5, 6, 7, 2, 4, 3, then the typed weight,
-            ' column 8, column 9 and the user ID.
-            archivo.WriteLine(InvReader.GetString(0) & vbTab & InvReader.GetString(1) & vbTab & InvReader.GetString(5) & vbTab & InvReader.GetString(6) & vbTab & InvReader.GetString(7) & vbTab & InvReader.GetString(2) & vbTab & InvReader.GetString(4) & vbTab & InvReader.GetString(3) & vbTab & TxtPeso.Text & vbTab & InvReader.GetString(8) & vbTab & valor & vbTab & FrmListPedido.LblUserID.Text)
-        End While
-        archivo.Close()
+        Using archivo
+            SqlCmd = New SqlCeCommand("Select Pedido, BultoIni, BultoFin, Referencia, Codigo, Descripcion, Cantidad, KG, M3, UsuarioPDT From ListData Where Pedido = @pedido", SqlConn)
+            SqlCmd.Parameters.AddWithValue("@pedido", LblPedido.Text)
+            InvReader = SqlCmd.ExecuteReader()
+            While InvReader.Read()
+                Dim valor As String
+                ' A null column 9 is written as "0".
+                If InvReader.IsDBNull(9) Then
+                    valor = "0"
+                Else
+                    valor = InvReader.GetString(9)
+                End If
+                ' Tab-separated fields go in the order 0, 1, 5, 6, 7, 2, 4, 3, then the typed weight,
+                ' column 8, column 9 and the user ID.
+                archivo.WriteLine(InvReader.GetString(0) & vbTab & InvReader.GetString(1) & vbTab & InvReader.GetString(5) & vbTab & InvReader.GetString(6) & vbTab & InvReader.GetString(7) & vbTab & InvReader.GetString(2) & vbTab & InvReader.GetString(4) & vbTab & InvReader.GetString(3) & vbTab & TxtPeso.Text & vbTab & InvReader.GetString(8) & vbTab & valor & vbTab & FrmListPedido.LblUserID.Text)
+            End While
+            InvReader.Close()
+            archivo.Close()
+        End Using
         MsgBox("El peso para este pedido es: " & TxtPeso.Text & " KG", MsgBoxStyle.Information)
         FrmListPedido.Show()
         FrmListPedido.TxtPedido.Text = ""
@@ -113,11 +116,13 @@ Public Class FrmListPeso
     End Sub
 
     ''' <summary>
-    ''' Any key pressed while Save has focus saves and leaves, not only Enter.
+    ''' Enter pressed while Save has focus saves and leaves, as a click does; other keys do not.
     ''' </summary>
     Private Sub BT_Save_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles BT_Save.KeyDown
-        GuardarPeso()
-        ImpSalir()
+        If e.KeyCode = Keys.Enter Then
+            GuardarPeso()
+            ImpSalir()
+        End If
     End Sub
 
     Private Sub CalculoPesoPedido()
@@ -127,6 +132,8 @@ Public Class FrmListPeso
             ' Column 2 is the package's first number, so the package's rows come together.
             SqlCmd = New SqlCeCommand("Select Pedido, PesoBulto, BultoIni From ListData Where Pedido = @pedido Order By BultoIni, BultoFin", SqlConn)
             SqlCmd.Parameters.AddWithValue("@pedido", LblPedido.Text)
+            ' An order with no rows shows 0, not the previous order's total.
+            LblPesoOri.Text = CStr(pesoTotal)
             ListReader = SqlCmd.ExecuteReader()
             While ListReader.Read()
                 If LblPedido.Text = Trim(ListReader.GetString(0)) Then
@@ -135,12 +142,12 @@ Public Class FrmListPeso
                     ' skipped when it comes first, since ultimo starts as "0".
                     If ultimo <> Trim(ListReader.GetString(2)) Then
                         pesoTotal += CDbl(ListReader.GetString(1))
-                        ' If no row matches the order, LblPesoOri keeps its previous text.
                         LblPesoOri.Text = CStr(pesoTotal)
                     End If
                     ultimo = Trim(ListReader.GetString(2))
                 End If
             End While
+            ListReader.Close()
         Catch ex As Exception
             MsgBox(ex.Message.ToString(), MsgBoxStyle.OkOnly)
         End Try
@@ -157,6 +164,7 @@ Public Class FrmListPeso
                     encontrado = True
                 End If
             End While
+            ListReader.Close()
             If Not encontrado Then
                 Try
                     SqlCmd = New SqlCeCommand("Insert Into PedidoPeso (Pedido, Peso) Values (@pedido, @peso)", SqlConn)
@@ -205,6 +213,7 @@ Public Class FrmListPeso
                     TxtPeso.Focus()
                 End If
             End While
+            ListReader.Close()
             If Not encontrado Then
                 LblPesoReal.Text = "0"
                 ' "0.0" is numeric but not above zero, so Save stays disabled until a positive

@@ -14,7 +14,7 @@ Public Class FrmListSeriePais
     End Sub
 
     Private Sub Txt_Serie_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Txt_Serie.KeyDown
-        If e.KeyData = Keys.Enter And Txt_Pais.Text <> "" Then
+        If e.KeyData = Keys.Enter And Txt_Pais.Text <> "" And Txt_Serie.Text <> "" Then
             ' LblIni.Text holds the only running count; VB converts the label text to a number for
             ' the addition and back to text on assignment.
             LblIni.Text = LblIni.Text + 1
@@ -90,15 +90,18 @@ Public Class FrmListSeriePais
                 ' False overwrites any earlier file for the same order, so each save holds the
                 ' full list.
                 Dim ArchText As New StreamWriter("\Application\Casio\PaiSeries\PS" & Lbl_Pedido.Text & ".txt", False)
-                SqlCmd = New SqlCeCommand("Select Pedido, Bulto, Codigo, Referencia, Pais, Serie, UsuarioPDT, FechaCap, ID From SeriePais Where Pedido = @pedido", SqlConn)
-                SqlCmd.Parameters.AddWithValue("@pedido", Lbl_Pedido.Text)
-                InvReader = SqlCmd.ExecuteReader
-                While InvReader.Read
-                    ' The first seven columns must be strings; the last two go through GetValue
-                    ' and may be any type.
-                    ArchText.WriteLine(InvReader.GetString(0) & "" & vbTab & "" & InvReader.GetString(1) & "" & vbTab & "" & InvReader.GetString(2) & "" & vbTab & "" & InvReader.GetString(3) & "" & vbTab & "" & InvReader.GetString(4) & "" & vbTab & "" & InvReader.GetString(5) & "" & vbTab & "" & InvReader.GetString(6) & "" & vbTab & "" & InvReader.GetValue(7) & vbTab & "" & InvReader.GetValue(8))
-                End While
-                ArchText.Close()
+                Using ArchText
+                    SqlCmd = New SqlCeCommand("Select Pedido, Bulto, Codigo, Referencia, Pais, Serie, UsuarioPDT, FechaCap, ID From SeriePais Where Pedido = @pedido", SqlConn)
+                    SqlCmd.Parameters.AddWithValue("@pedido", Lbl_Pedido.Text)
+                    InvReader = SqlCmd.ExecuteReader
+                    While InvReader.Read
+                        ' The first seven columns must be strings; the last two go through GetValue
+                        ' and may be any type.
+                        ArchText.WriteLine(InvReader.GetString(0) & "" & vbTab & "" & InvReader.GetString(1) & "" & vbTab & "" & InvReader.GetString(2) & "" & vbTab & "" & InvReader.GetString(3) & "" & vbTab & "" & InvReader.GetString(4) & "" & vbTab & "" & InvReader.GetString(5) & "" & vbTab & "" & InvReader.GetString(6) & "" & vbTab & "" & InvReader.GetValue(7) & vbTab & "" & InvReader.GetValue(8))
+                    End While
+                    InvReader.Close()
+                    ArchText.Close()
+                End Using
                 MsgBox("El archivo se guardo correctamente", MsgBoxStyle.Information)
             Catch ex As Exception
                 MsgBox(ex.Message.ToString)

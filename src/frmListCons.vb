@@ -16,8 +16,8 @@ Public Class FrmListCons
 
     End If
     FrmListCap.Show()
-    ' The barcode label is filled only by tapping a grid row, so a tapped barcode takes precedence
-    ' over the typed code.
+    ' The barcode label is filled only by tapping a grid row and cleared by typing, so a tapped
+    ' barcode takes precedence over the code it set.
     If LblBarra.Text = "" Then
       FrmListCap.TxtCod.Text = TxtCod.Text
     Else
@@ -69,7 +69,8 @@ Public Class FrmListCons
       BSList.DataSource = Inv
     Catch k As RowNotInTableException
       MessageBox.Show("No Hay Datos en la base de datos")
-
+    Catch ex As Exception
+      MsgBox("Buscar:" & ex.Message.ToString)
     End Try
   End Sub
 
@@ -87,6 +88,8 @@ Public Class FrmListCons
       BSList.DataSource = Inv
     Catch k As RowNotInTableException
       MessageBox.Show("No Hay Datos en la base de datos")
+    Catch ex As Exception
+      MsgBox("Listar:" & ex.Message.ToString)
     End Try
   End Sub
 
@@ -114,6 +117,13 @@ Public Class FrmListCons
     Catch ex As Exception
 
     End Try
+  End Sub
+
+  ''' <summary>
+  ''' A typed code drops the barcode of an earlier tap; a tap sets the code, then the barcode.
+  ''' </summary>
+  Private Sub TxtCod_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtCod.TextChanged
+    LblBarra.Text = ""
   End Sub
 
   Private Sub FrmListCons_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

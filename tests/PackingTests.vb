@@ -76,6 +76,8 @@ Public Class PackingTests
                 Assert.Equal("0007", range.TxtBulto.Text)
                 Assert.Equal({"El bulto inicial no puede ser mayor al bulto final, verifique"}, Said)
                 Assert.Equal("0007", range.TxtBultoFin.Text)
+                range.TxtBultoFin.Text = "1x"
+                Assert.Equal("", range.TxtBultoFin.Text)
                 range.TxtBultoFin.Text = "12"
                 Press(range.TxtBultoFin, Keys.Enter)
                 Assert.Equal("0012", range.TxtBultoFin.Text)
@@ -106,6 +108,12 @@ Public Class PackingTests
                 Assert.Equal("0001|0002|B100|7502|SILLA|6|27|1.5|007|27|39" & vbLf & "0003|0003|B200|1|12|0.8|12|39",
                              Db.Exec("SELECT BultoIni, BultoFin, Referencia, Codigo, Descripcion, Cantidad, KG, M3, UsuarioPDT, PesoBulto, PesoPedido FROM ListData WHERE Codigo IS NOT NULL;" &
                                      "SELECT BultoIni, BultoFin, Referencia, Cantidad, KG, M3, PesoBulto, PesoPedido FROM ListData WHERE Codigo IS NULL"))
+
+                ' The accumulated label sums the reference over all the order's packages.
+                Db.Exec("INSERT INTO ListData (Pedido, BultoIni, BultoFin, Referencia, Cantidad) VALUES ('500', '0009', '0009', 'B100', 3)")
+                capture.TxtCod.Text = "7502"
+                Press(capture.TxtCod, Keys.Enter)
+                Assert.Equal("9", capture.LblAcu.Text)
 
                 capture.TxtCod.Text = "7504"
                 Press(capture.TxtCod, Keys.Enter)
@@ -148,9 +156,24 @@ Public Class PackingTests
                 Assert.Equal("B100|45|54" & vbLf & "B100|9|54", Db.Exec("SELECT Referencia, PesoBulto, PesoPedido FROM ListData ORDER BY ID"))
                 Assert.Equal(2, CType(lines.BSList.DataSource, DataTable).Rows.Count)
 
-                Db.Exec("INSERT INTO ListData (Pedido, BultoIni, BultoFin, Referencia, Cantidad) VALUES ('500', '0004', '0004', 'B300', 1)")
+                Db.Exec("INSERT INTO ListData (Pedido, BultoIni, BultoFin, Referencia, Cantidad) VALUES ('500', '0004', '0004', 'B900', 1)")
                 lines.BT_Buscar.PerformClick()
                 Assert.Equal(3, CType(lines.BSList.DataSource, DataTable).Rows.Count)
+
+                ' A line with no article keeps no per-unit values from the line picked before it.
+                Tap(lines.DataGrid1, 0)
+                Tap(lines.DataGrid1, 2)
+                Assert.Equal("B900||", String.Join("|", lines.LblCodigo.Text, lines.LblM3.Text, lines.LblKG.Text))
+                lines.BT_Actualizar.PerformClick()
+                Assert.Equal("", Db.Exec("SELECT KG FROM ListData WHERE Referencia = 'B900'"))
+
+                Db.Exec("ALTER TABLE ListData RENAME TO ListData_X")
+                Try
+                    Activate(lines)
+                    Assert.StartsWith("Listar:", Said.Last())
+                Finally
+                    Db.Exec("ALTER TABLE ListData_X RENAME TO ListData")
+                End Try
             End Sub)
     End Sub
 
@@ -176,6 +199,10 @@ Public Class PackingTests
                 weights.btAct.PerformClick()
                 Assert.Equal("31.5|41" & vbLf & "31.5|41" & vbLf & "|41", Db.Exec("SELECT PesoBultoReal, PesoPedidoReal FROM ListData ORDER BY ID"))
                 Assert.Equal("31.5", CStr(weights.DataGrid1.Item(0, 2)))
+                Tap(weights.DataGrid1, 0)
+                Assert.Equal("31.5", weights.TxtPesoButlo.Text)
+                Tap(weights.DataGrid1, 1)
+                Assert.Equal("", weights.TxtPesoButlo.Text)
             End Sub)
     End Sub
 
@@ -220,6 +247,8 @@ Public Class PackingTests
                 Assert.Equal("0|0.0|39", String.Join("|", weight.LblPesoReal.Text, weight.TxtPeso.Text, weight.LblPesoOri.Text))
                 Assert.False(weight.BT_Save.Enabled)
                 weight.TxtPeso.Text = "41.5"
+                Press(weight.BT_Save, Keys.Tab)
+                Assert.True(weight.Visible)
                 weight.BT_Save.PerformClick()
                 Assert.Equal({"El peso para este pedido es: 41.5 KG"}, Said)
                 Assert.Equal({"500" & vbTab & "0001" & vbTab & "SILLA" & vbTab & "4" & vbTab & "18" & vbTab & "0002" & vbTab & "7502" & vbTab & "B100" & vbTab & "41.5" & vbTab & "1" & vbTab & "007" & vbTab & "007",
@@ -252,13 +281,13 @@ Public Class PackingTests
                 capture.BT_SeriePais.PerformClick()
                 Dim serials = MyProject.Forms.FrmListSeriePais
                 serials.Txt_Pais.Text = "MX"
-                For Each serial In {"S1", "S2"}
+                For Each serial In {"", "S1", "S2"}
                     serials.Txt_Serie.Text = serial
                     Press(serials.Txt_Serie, Keys.Enter)
                 Next
                 Assert.Equal("2", serials.LblIni.Text)
                 Assert.Equal({"Ha caputado el total de series para este articulo"}, Said)
-                Assert.Equal("500|0001|7502|B100|MX|S1|007" & vbLf & "500|0001|7502|B100|MX|S2|007", Db.Exec("SELECT Pedido, Bulto, Codigo, Referencia, Pais, Serie, UsuarioPDT FROM SeriePais"))
+                Assert.Equal("500|0001 - 0002|7502|B100|MX|S1|007" & vbLf & "500|0001 - 0002|7502|B100|MX|S2|007", Db.Exec("SELECT Pedido, Bulto, Codigo, Referencia, Pais, Serie, UsuarioPDT FROM SeriePais"))
                 Assert.Equal("MX|S2", serials.DataGrid1.Item(1, 4) & "|" & serials.DataGrid1.Item(1, 5))
 
                 serials.BT_Elim.PerformClick()
@@ -275,7 +304,7 @@ Public Class PackingTests
                 Assert.Equal("El archivo se guardo correctamente", Said.Last())
                 Dim lines = File.ReadAllLines(export)
                 Assert.Equal(2, lines.Length)
-                Assert.StartsWith("500" & vbTab & "0001" & vbTab & "7502" & vbTab & "B100" & vbTab & "MX" & vbTab & "S1" & vbTab & "007" & vbTab, lines(0))
+                Assert.StartsWith("500" & vbTab & "0001 - 0002" & vbTab & "7502" & vbTab & "B100" & vbTab & "MX" & vbTab & "S1" & vbTab & "007" & vbTab, lines(0))
                 Assert.True(capture.Visible)
                 capture.BT_SeriePais.PerformClick()
                 serials.BT_Regresar.PerformClick()
