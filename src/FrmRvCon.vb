@@ -20,13 +20,15 @@ Public Class FrmRvCon
             InvTable.Locale = CultureInfo.InvariantCulture
             InvAdap.Fill(InvTable)
             ' Indexes 0 to 2 need the query to return at least three columns; fewer raise an
-            ' exception the Catch below does not handle.
+            ' exception that the last Catch below shows.
             InvTable.Columns(0).ReadOnly = True
             InvTable.Columns(1).ReadOnly = True
             InvTable.Columns(2).ReadOnly = True
             BSList.DataSource = InvTable
         Catch rowNotInTableEx As RowNotInTableException
             MessageBox.Show("No Hay Datos en la base de datos")
+        Catch ex As Exception
+            MsgBox(ex.Message.ToString)
         End Try
 
     End Sub
@@ -50,6 +52,8 @@ Public Class FrmRvCon
             BSList.DataSource = InvTable
         Catch rowNotInTableEx As RowNotInTableException
             MessageBox.Show("No Hay Datos en la base de datos")
+        Catch ex As Exception
+            MsgBox(ex.Message.ToString)
         End Try
     End Sub
 
@@ -72,6 +76,8 @@ Public Class FrmRvCon
             BSList.DataSource = InvTable
         Catch rowNotInTableEx As RowNotInTableException
             MessageBox.Show("No Hay Datos en la base de datos")
+        Catch ex As Exception
+            MsgBox(ex.Message.ToString)
         End Try
     End Sub
 

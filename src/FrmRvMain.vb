@@ -128,6 +128,7 @@ Public Class FrmRvMain
                     Total_sist = Total_sist + CDbl(Trim(InvReader.GetString(3)))
                     Total_cap = Total_cap + CDbl(Trim(InvReader.GetString(6)))
                 Loop
+                InvReader.Close()
                 Repote.WriteLine(" ")
                 Repote.WriteLine("                            Total en Sist. = " & Total_sist & "     Total Cap. = " & Total_cap)
                 Repote.WriteLine(" ")
@@ -172,17 +173,23 @@ Public Class FrmRvMain
 
         Catch ex As RowNotInTableException
             MessageBox.Show("No Hay Datos en la base de datos")
+        Catch ex As Exception
+            MsgBox("Listar:" & ex.Message.ToString)
         End Try
     End Sub
 
     Private Sub DataGrid1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DataGrid1.MouseUp
-        Dim currRow As Long
-        currRow = DataGrid1.CurrentRowIndex
-        ' Columns 0, 1 and 2 of the selected row are taken as order, client and country, and are
-        ' later handed to the capture screen.
-        TxtPedido.Text = Trim(CStr(DataGrid1.Item(CInt(currRow), 0)))
-        Client = Trim(CStr(DataGrid1.Item(CInt(currRow), 1)))
-        Pais = Trim(CStr(DataGrid1.Item(CInt(currRow), 2)))
+        Try
+            Dim currRow As Long
+            currRow = DataGrid1.CurrentRowIndex
+            ' Columns 0, 1 and 2 of the selected row are taken as order, client and country, and
+            ' are later handed to the capture screen. With no current row the read throws and the
+            ' tap is ignored.
+            TxtPedido.Text = Trim(CStr(DataGrid1.Item(CInt(currRow), 0)))
+            Client = Trim(CStr(DataGrid1.Item(CInt(currRow), 1)))
+            Pais = Trim(CStr(DataGrid1.Item(CInt(currRow), 2)))
+        Catch ex As Exception
+        End Try
     End Sub
 
     Private Sub BT_Cons_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_Cons.Click

@@ -50,6 +50,11 @@ Public Class ReviewTests
                 Assert.True(MyProject.Forms.FrmRvCon.Visible)
                 Assert.Equal("7001", MyProject.Forms.FrmRvCon.LblPedido.Text)
                 MyProject.Forms.FrmRvCon.Button_Salir.PerformClick()
+
+                ' A tap on an empty list is ignored.
+                Db.Exec("DELETE FROM RvPedido")
+                Activate(main)
+                Tap(main.DataGrid1, 0)
                 main.Button_Back.PerformClick()
                 Assert.True(MyProject.Forms.FrmInicio.Visible)
                 Assert.False(main.Visible)
