@@ -58,8 +58,9 @@ Public Class StartTests
                 menu.BtChange.PerformClick()
                 Assert.True(MyProject.Forms.FrmUser.Visible)
 
-                ' A blank version opens the packing list; text that is no number opens nothing.
-                For Each version In {" ", "X"}
+                ' Text that is no number opens nothing; a blank version, left for the other tests,
+                ' opens the packing list.
+                For Each version In {"X", " "}
                     Db.Exec("UPDATE VERSIONSWITCH SET Estado = '" & version & "'")
                     MyProject.Forms.FrmListPedido.Hide()
                     MyProject.Forms.FrmInicio = Nothing
