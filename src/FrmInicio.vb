@@ -51,11 +51,11 @@ Public Class FrmInicio
 
         LblFecha.Text = System.DateTime.Now.ToShortDateString
 
-        buscarVercsion()
+        buscarVersion()
 
     End Sub
     'Buscar el valor de la versión
-    Private Sub buscarVercsion()
+    Private Sub buscarVersion()
         Try
             Cursor.Current = Cursors.WaitCursor
             ' The shared connection is opened only when closed and is left open here.

@@ -129,7 +129,7 @@ Public Class FrmInvCapt
                 OraConn.Open()
             End If
 
-            Dim bExitencia As Boolean = False
+            Dim bExistencia As Boolean = False
 
             OraCmd = New OracleCommand("Select IDINV, IDUBICA, REFERENCIA, CANTIDAD, ID From COMP01.INVDATA Where IDINV = :pInv and IDUBICA = :pUbica And Referencia = :pRef", OraConn)
             OraCmd.Parameters.AddWithValue("pInv", strINVID)
@@ -139,7 +139,7 @@ Public Class FrmInvCapt
 
             While OraReader.Read
                 If Trim(OraReader.GetString(0)) = strINVID And Trim(OraReader.GetString(1)) = strUBICAID And Trim(OraReader.GetString(2)) = LblRef.Text Then
-                    bExitencia = True
+                    bExistencia = True
 
                     LblAcu.Text = Trim(CStr(OraReader.GetValue(3)))
                     iID = CInt(Trim(CStr(OraReader.GetValue(4))))
@@ -148,7 +148,7 @@ Public Class FrmInvCapt
 
             OraReader.Close()
 
-            If bExitencia = False Then
+            If bExistencia = False Then
                 LblAcu.Text = "0"
                 iID = 0
             End If
@@ -173,7 +173,7 @@ Public Class FrmInvCapt
                 OraConn.Open()
             End If
 
-            Dim bExitencia As Boolean = False
+            Dim bExistencia As Boolean = False
 
             ' A stored row is updated, whatever its count; with none (iID 0) a row is inserted.
             If iID <> 0 Then

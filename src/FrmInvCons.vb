@@ -24,7 +24,7 @@ Public Class FrmInvCons
             OraAdapter = New OracleDataAdapter(SelCmd)
             Dim OraCom As New OracleCommandBuilder(OraAdapter)
             Dim dt As New DataTable
-            Dim Col1, colX, Col2, Col4 As DataColumn
+            Dim colReferencia, colCantidad, colCapturado, colID As DataColumn
             Dim numeroR As Integer
 
             dt.Locale = System.Globalization.CultureInfo.InvariantCulture
@@ -44,39 +44,39 @@ Public Class FrmInvCons
 
             Dim ts As New DataGridTableStyle
             ts.MappingName = dt.TableName
-            Col1 = dt.Columns(0)
-            colX = dt.Columns(1)
-            Col2 = dt.Columns(2)
-            Col4 = dt.Columns(3)
+            colReferencia = dt.Columns(0)
+            colCantidad = dt.Columns(1)
+            colCapturado = dt.Columns(2)
+            colID = dt.Columns(3)
 
-            Dim tc20 As New DataGridTextBoxColumn
+            Dim tcCantidad As New DataGridTextBoxColumn
 
-            Dim tc21 As New DataGridTextBoxColumn
+            Dim tcReferencia As New DataGridTextBoxColumn
 
-            Dim tc22 As New DataGridTextBoxColumn
+            Dim tcCapturado As New DataGridTextBoxColumn
 
-            Dim tc23 As New DataGridTextBoxColumn
-            tc23.Width = 20
-            tc23.MappingName = Col4.ColumnName
-            tc23.HeaderText = Col4.ColumnName
+            Dim tcID As New DataGridTextBoxColumn
+            tcID.Width = 20
+            tcID.MappingName = colID.ColumnName
+            tcID.HeaderText = colID.ColumnName
 
-            tc21.Width = 100
-            tc21.MappingName = Col1.ColumnName
-            tc21.HeaderText = Col1.ColumnName
+            tcReferencia.Width = 100
+            tcReferencia.MappingName = colReferencia.ColumnName
+            tcReferencia.HeaderText = colReferencia.ColumnName
 
-            tc20.Width = 40
-            tc20.MappingName = colX.ColumnName
-            tc20.HeaderText = colX.ColumnName
+            tcCantidad.Width = 40
+            tcCantidad.MappingName = colCantidad.ColumnName
+            tcCantidad.HeaderText = colCantidad.ColumnName
 
 
-            tc22.Width = 140
-            tc22.MappingName = Col2.ColumnName
-            tc22.HeaderText = Col2.ColumnName
+            tcCapturado.Width = 140
+            tcCapturado.MappingName = colCapturado.ColumnName
+            tcCapturado.HeaderText = colCapturado.ColumnName
 
-            ts.GridColumnStyles.Add(tc21)
-            ts.GridColumnStyles.Add(tc20)
-            ts.GridColumnStyles.Add(tc22)
-            ts.GridColumnStyles.Add(tc23)
+            ts.GridColumnStyles.Add(tcReferencia)
+            ts.GridColumnStyles.Add(tcCantidad)
+            ts.GridColumnStyles.Add(tcCapturado)
+            ts.GridColumnStyles.Add(tcID)
             DataGrid1.TableStyles.Add(ts)
             DataGrid1.Enabled = True
             numeroR = 0

@@ -55,7 +55,7 @@ Public Class FrmInvMenu
             Dim OraCmdBuilder As OracleCommandBuilder = New OracleCommandBuilder(OraAdapter)
 
             Dim tSource As DataTable = New DataTable()
-            Dim cId, cName, [cType] As DataColumn
+            Dim cId, cInvId, cModificado As DataColumn
             '-Estable el Locale con instrucciones que entiende el motor SQL
             'sin este código se produce el error
             ' Conversión de cadena "1,2" a tipo Double no válido.
@@ -79,8 +79,8 @@ Public Class FrmInvMenu
 
             '* Actualiza los nombres
             cId = tSource.Columns(0)
-            cName = tSource.Columns(1)
-            [cType] = tSource.Columns(2)
+            cInvId = tSource.Columns(1)
+            cModificado = tSource.Columns(2)
 
             '* Crea las columnas personalizadas (puedes modificar las propiedades)
             Dim ColA1 As New DataGridTextBoxColumn
@@ -90,11 +90,11 @@ Public Class FrmInvMenu
             ColA1.MappingName = cId.ColumnName
             ColA1.HeaderText = cId.ColumnName
             ColA2.Width = 120
-            ColA2.MappingName = cName.ColumnName
-            ColA2.HeaderText = cName.ColumnName
+            ColA2.MappingName = cInvId.ColumnName
+            ColA2.HeaderText = cInvId.ColumnName
             ColA3.Width = 140
-            ColA3.MappingName = [cType].ColumnName
-            ColA3.HeaderText = [cType].ColumnName
+            ColA3.MappingName = cModificado.ColumnName
+            ColA3.HeaderText = cModificado.ColumnName
 
             gList1.GridColumnStyles.Add(ColA1)
             gList1.GridColumnStyles.Add(ColA2)

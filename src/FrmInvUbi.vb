@@ -198,28 +198,28 @@ Public Class FrmInvUbi
             ' The DataGrid applies a table style only when MappingName equals the name of the
             ' bound table.
             ts1.MappingName = dt.TableName
-            Dim dc1 As DataColumn
-            Dim dc2 As DataColumn
-            Dim dc0 As DataColumn
-            dc0 = dt.Columns.Item(0)
-            dc1 = dt.Columns.Item(1)
-            dc2 = dt.Columns.Item(2)
+            Dim dcModificado As DataColumn
+            Dim dcId As DataColumn
+            Dim dcUbica As DataColumn
+            dcUbica = dt.Columns.Item(0)
+            dcModificado = dt.Columns.Item(1)
+            dcId = dt.Columns.Item(2)
 
-            Dim tc1 As New DataGridTextBoxColumn
-            Dim tc2 As New DataGridTextBoxColumn
-            Dim tc0 As New DataGridTextBoxColumn
-            tc1.Width = 20
-            tc1.MappingName = dc2.ColumnName
-            tc1.HeaderText = dc2.ColumnName
-            tc2.Width = 140
-            tc2.MappingName = dc0.ColumnName
-            tc2.HeaderText = dc0.ColumnName
-            tc0.Width = 140
-            tc0.MappingName = dc1.ColumnName
-            tc0.HeaderText = dc1.ColumnName
-            ts1.GridColumnStyles.Add(tc2)
-            ts1.GridColumnStyles.Add(tc0)
-            ts1.GridColumnStyles.Add(tc1)
+            Dim tcId As New DataGridTextBoxColumn
+            Dim tcUbica As New DataGridTextBoxColumn
+            Dim tcModificado As New DataGridTextBoxColumn
+            tcId.Width = 20
+            tcId.MappingName = dcId.ColumnName
+            tcId.HeaderText = dcId.ColumnName
+            tcUbica.Width = 140
+            tcUbica.MappingName = dcUbica.ColumnName
+            tcUbica.HeaderText = dcUbica.ColumnName
+            tcModificado.Width = 140
+            tcModificado.MappingName = dcModificado.ColumnName
+            tcModificado.HeaderText = dcModificado.ColumnName
+            ts1.GridColumnStyles.Add(tcUbica)
+            ts1.GridColumnStyles.Add(tcModificado)
+            ts1.GridColumnStyles.Add(tcId)
             DataGrid1.TableStyles.Add(ts1)
             DataGrid1.Enabled = True
             Dim hay As Integer

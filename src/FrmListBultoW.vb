@@ -174,7 +174,7 @@ Public Class FrmListBultoW
 #Region "Desde el datagrid"
     Private Sub DataGrid1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DataGrid1.MouseUp
         Dim i As Long
-        Dim Pew As String = ""
+        Dim PesoReal As String = ""
         Try
 
             i = DataGrid1.CurrentRowIndex
@@ -183,13 +183,13 @@ Public Class FrmListBultoW
             LblBulto.Text = Trim(DataGrid1.Item(i, 0))
             LblPesoBulto.Text = Trim(DataGrid1.Item(i, 1))
             ' The real weight is DBNull until one is saved. Trim on DBNull throws, so the inner
-            ' Catch leaves Pew as "".
+            ' Catch leaves PesoReal as "".
             Try
-                Pew = Trim(DataGrid1.Item(i, 2))
+                PesoReal = Trim(DataGrid1.Item(i, 2))
             Catch ex As Exception
             End Try
 
-            If Pew <> "" Then
+            If PesoReal <> "" Then
                 TxtPesoButlo.Text = Trim(DataGrid1.Item(i, 2))
             Else
                 TxtPesoButlo.Text = ""

@@ -58,15 +58,15 @@ Public Class FrmListCons
           iInd += 1
         End While
       End If
-      Dim woBuild As New SqlCeCommandBuilder(InvAdap)
-      Dim Inv As New DataTable()
-      Inv.Locale = System.Globalization.CultureInfo.InvariantCulture
-      InvAdap.Fill(Inv)
+      Dim InvBuild As New SqlCeCommandBuilder(InvAdap)
+      Dim TablaInv As New DataTable()
+      TablaInv.Locale = System.Globalization.CultureInfo.InvariantCulture
+      InvAdap.Fill(TablaInv)
       ' The columns exist only after Fill, so they can be set read-only only at this point.
-      Inv.Columns.Item(0).ReadOnly = True
-      Inv.Columns.Item(1).[ReadOnly] = True
-      Inv.Columns.Item(2).[ReadOnly] = True
-      BSList.DataSource = Inv
+      TablaInv.Columns.Item(0).ReadOnly = True
+      TablaInv.Columns.Item(1).[ReadOnly] = True
+      TablaInv.Columns.Item(2).[ReadOnly] = True
+      BSList.DataSource = TablaInv
     Catch k As RowNotInTableException
       MessageBox.Show("No Hay Datos en la base de datos")
     Catch ex As Exception
@@ -78,14 +78,14 @@ Public Class FrmListCons
   Private Sub Listar()
     Try
       'Hace la busqueda
-      Dim woBuild As New SqlCeCommandBuilder(InvAdap)
-      Dim Inv As New DataTable()
-      Inv.Locale = System.Globalization.CultureInfo.InvariantCulture
-      InvAdap.Fill(Inv)
-      Inv.Columns.Item(0).ReadOnly = True
-      Inv.Columns.Item(1).[ReadOnly] = True
-      Inv.Columns.Item(2).[ReadOnly] = True
-      BSList.DataSource = Inv
+      Dim InvBuild As New SqlCeCommandBuilder(InvAdap)
+      Dim TablaInv As New DataTable()
+      TablaInv.Locale = System.Globalization.CultureInfo.InvariantCulture
+      InvAdap.Fill(TablaInv)
+      TablaInv.Columns.Item(0).ReadOnly = True
+      TablaInv.Columns.Item(1).[ReadOnly] = True
+      TablaInv.Columns.Item(2).[ReadOnly] = True
+      BSList.DataSource = TablaInv
     Catch k As RowNotInTableException
       MessageBox.Show("No Hay Datos en la base de datos")
     Catch ex As Exception

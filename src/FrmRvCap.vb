@@ -192,8 +192,8 @@ Public Class FrmRvCap
     End Sub
 
     Private Sub GenerarFile()
-        Dim iReadLine As Integer = 0
-        Dim iTemp As Integer = 0
+        Dim iTotalSist As Integer = 0
+        Dim iTotalCap As Integer = 0
         'Export The files
         iDif = 0
         'Generar Reporte
@@ -215,25 +215,25 @@ Public Class FrmRvCap
             ' in the 10-wide column.
             MiArchivo.WriteLine(Mid(Trim(InvReader.GetString(0)) & "          ", 1, 10) & vbTab & Trim(InvReader.GetString(1)) & vbTab & Trim(InvReader.GetString(9)) & vbTab & Mid(Trim(InvReader.GetString(2)) & "              ", 1, 14) & vbTab & Mid(Trim(InvReader.GetString(5)) & "             ", 1, 13) & vbTab & FormatNumber(Trim(InvReader.GetString(6)), 6) & vbTab & FormatNumber(Trim(InvReader.GetString(7)), 4))
             ' The totals are Integers, so each row's quantity is rounded as it is added.
-            iReadLine = iReadLine + CDbl(Trim(InvReader.GetString(2)))
-            iTemp = iTemp + CDbl(Trim(InvReader.GetString(5)))
+            iTotalSist = iTotalSist + CDbl(Trim(InvReader.GetString(2)))
+            iTotalCap = iTotalCap + CDbl(Trim(InvReader.GetString(5)))
         Loop
         InvReader.Close()
 
         'Forma archivo
         MiArchivo.Flush()
         MiArchivo.WriteLine(" ")
-        MiArchivo.WriteLine("                            Total en Sist. = " & iReadLine & "     Total Cap. = " & iTemp)
+        MiArchivo.WriteLine("                            Total en Sist. = " & iTotalSist & "     Total Cap. = " & iTotalCap)
         MiArchivo.WriteLine(" ")
         ' Equal totals mean the order is complete, fewer captured means incomplete, and more means
         ' over-supplied.
-        If iTemp = iReadLine Then
+        If iTotalCap = iTotalSist Then
             MiArchivo.WriteLine("                                        Pedido Completo")
             iDif = 0
-        ElseIf iTemp < iReadLine Then
+        ElseIf iTotalCap < iTotalSist Then
             MiArchivo.WriteLine("                                      Pedido Incompleto")
             iDif = 1
-        ElseIf iTemp > iReadLine Then
+        ElseIf iTotalCap > iTotalSist Then
             MiArchivo.WriteLine("                                El Pedido Esta Excedido")
             iDif = 2
         End If

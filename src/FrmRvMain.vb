@@ -96,7 +96,7 @@ Public Class FrmRvMain
     End Sub
 
     Private Sub Button_Gen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Gen.Click
-        Dim Repote As StreamWriter
+        Dim Reporte As StreamWriter
 
         If TxtPedido.Text <> "" Then
             quest = MsgBox("¿Desea generar el reporte?", MsgBoxStyle.YesNo)
@@ -109,10 +109,10 @@ Public Class FrmRvMain
                 Total_cap = 0
                 ' The file is named after the order, so generating the report again replaces the
                 ' earlier file.
-                Repote = New StreamWriter("\Application\Casio\Revision\Reportes\" & TxtPedido.Text & ".txt")
-                Repote.WriteLine("No. Pedido: " & TxtPedido.Text & " - Nombre del Cliente: " & Client & " - Pais: " & Pais)
-                Repote.WriteLine(" ")
-                Repote.WriteLine("No. Pedido" & ControlChars.Tab & "Referencia" & ControlChars.Tab & "Codigo       " & ControlChars.Tab & "Cantidad Sist." & ControlChars.Tab & "Cantidad Cap." & ControlChars.Tab & "Peso    " & ControlChars.Tab & "M3     ")
+                Reporte = New StreamWriter("\Application\Casio\Revision\Reportes\" & TxtPedido.Text & ".txt")
+                Reporte.WriteLine("No. Pedido: " & TxtPedido.Text & " - Nombre del Cliente: " & Client & " - Pais: " & Pais)
+                Reporte.WriteLine(" ")
+                Reporte.WriteLine("No. Pedido" & ControlChars.Tab & "Referencia" & ControlChars.Tab & "Codigo       " & ControlChars.Tab & "Cantidad Sist." & ControlChars.Tab & "Cantidad Cap." & ControlChars.Tab & "Peso    " & ControlChars.Tab & "M3     ")
                 Dim EXISTS As Boolean
                 EXISTS = False
                 SqlCmd = New SqlCeCommand("Select Pedido, Referencia, Codigo, CantSist, M3U, KGU, COALESCE(CantCap, 0), COALESCE(KG, 0), COALESCE(M3, 0) From RvDetalle Where Pedido = @pedido", SqlConn)
@@ -122,26 +122,26 @@ Public Class FrmRvMain
                     ' Columns 3 and 6 hold the system and counted quantities as text; columns 4
                     ' and 5 are not printed. Mid over Trim plus spaces pads or cuts each field to
                     ' a fixed width, so "A12" becomes "A12" followed by seven spaces.
-                    Repote.WriteLine(Mid((Trim(InvReader.GetString(0)) & Space(10)), 1, 10) & ControlChars.Tab & Trim(InvReader.GetString(1)) & ControlChars.Tab & Trim(InvReader.GetString(2)) & ControlChars.Tab & Mid((Trim(InvReader.GetString(3))) & Space(14), 1, 14) & ControlChars.Tab & Mid((Trim(InvReader.GetString(6))) & Space(13), 1, 13) & ControlChars.Tab & FormatNumber((Trim(InvReader.GetString(7))), 6) & ControlChars.Tab & FormatNumber((Trim(InvReader.GetString(8))), 4))
+                    Reporte.WriteLine(Mid((Trim(InvReader.GetString(0)) & Space(10)), 1, 10) & ControlChars.Tab & Trim(InvReader.GetString(1)) & ControlChars.Tab & Trim(InvReader.GetString(2)) & ControlChars.Tab & Mid((Trim(InvReader.GetString(3))) & Space(14), 1, 14) & ControlChars.Tab & Mid((Trim(InvReader.GetString(6))) & Space(13), 1, 13) & ControlChars.Tab & FormatNumber((Trim(InvReader.GetString(7))), 6) & ControlChars.Tab & FormatNumber((Trim(InvReader.GetString(8))), 4))
                     ' The Double sum is stored back into an Integer on every row, so fractional
                     ' quantities round at each step: 2.5 becomes 2.
                     Total_sist = Total_sist + CDbl(Trim(InvReader.GetString(3)))
                     Total_cap = Total_cap + CDbl(Trim(InvReader.GetString(6)))
                 Loop
                 InvReader.Close()
-                Repote.WriteLine(" ")
-                Repote.WriteLine("                            Total en Sist. = " & Total_sist & "     Total Cap. = " & Total_cap)
-                Repote.WriteLine(" ")
+                Reporte.WriteLine(" ")
+                Reporte.WriteLine("                            Total en Sist. = " & Total_sist & "     Total Cap. = " & Total_cap)
+                Reporte.WriteLine(" ")
                 ' Exactly one of the three verdicts is written, from comparing the counted total
                 ' with the system total.
                 If Total_cap = Total_sist Then
-                    Repote.WriteLine("                                        Pedido Completo")
+                    Reporte.WriteLine("                                        Pedido Completo")
                 ElseIf Total_cap < Total_sist Then
-                    Repote.WriteLine("                                        Pedido Incompleto")
+                    Reporte.WriteLine("                                        Pedido Incompleto")
                 ElseIf Total_cap > Total_sist Then
-                    Repote.WriteLine("                                        El Pedido Esta Excedido")
+                    Reporte.WriteLine("                                        El Pedido Esta Excedido")
                 End If
-                Repote.Close()
+                Reporte.Close()
 
                 MsgBox("Se ha generado el reporte", MsgBoxStyle.OkOnly)
             End If
