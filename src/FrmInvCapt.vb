@@ -34,7 +34,6 @@ Public Class FrmInvCapt
             StrCodAlter = TxtCod.Text
 
             Dim bEncontrado As Boolean = False
-            Dim bCodAlter As Boolean = False
 
             ' The same typed text is bound to both branches, so it matches either an alternate
             ' code or an article number; only company '91' and active items qualify.
@@ -172,8 +171,6 @@ Public Class FrmInvCapt
             If OraConn.State = ConnectionState.Closed Then
                 OraConn.Open()
             End If
-
-            Dim bExistencia As Boolean = False
 
             ' A stored row is updated, whatever its count; with none (iID 0) a row is inserted.
             If iID <> 0 Then

@@ -113,7 +113,7 @@ Public Class FrmListBulto
 
     End Sub
     Private Sub PesoBulto()
-        Dim vacio As Integer = "0"
+        Dim vacio As Integer = 0
         Try
 
 
@@ -220,8 +220,6 @@ Public Class FrmListBulto
     Private Sub VerifyCap()
         Dim num As Integer = 0
         Try
-
-            Dim recordsMatched As Boolean = False
 
             LSqlCmd = New SqlCeCommand("Select Count(*) As Datos From ListData Where Pedido = @pedido", SqlConn)
             LSqlCmd.Parameters.AddWithValue("@pedido", LblPedido.Text)

@@ -24,10 +24,9 @@ Public Class FrmListCap
 
     Private Sub Button_Salir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Salir.Click
         Quest = MsgBox("¿Esta seguro de haber finalizado la captura de este pedido?", vbYesNo)
-        ' 6 and 7 are the Yes and No results of MsgBox.
-        If Quest = 6 Then
+        If Quest = vbYes Then
             VerifyCap()
-        ElseIf Quest = 7 Then
+        ElseIf Quest = vbNo Then
             TxtCod.Focus()
         End If
     End Sub
@@ -226,8 +225,6 @@ Public Class FrmListCap
                 OraConn.Open()
             End If
 
-            Dim Exist As Boolean = False
-
             OraCmd = New OracleCommand("Select Pedido, BultoIni, BultoFin, KG From Comp01.Listdata Where Pedido = :pPedido" & _
             " and  BultoIni = :pBultoIni and BultoFin = :pBultoFin", OraConn)
             OraCmd.Parameters.AddWithValue("pPedido", LblPedido.Text)
@@ -237,7 +234,6 @@ Public Class FrmListCap
 
             While OraReader.Read()
                 If LblPedido.Text = Trim(OraReader.GetString(0)) And StrBulto = Trim(OraReader.GetString(1)) And StrBultoFin = Trim(OraReader.GetString(2)) Then
-                    Exist = True
                     ' Adding a string to a Double converts the string to a number.
                     dbPesoBulto = dbPesoBulto + Trim(OraReader.GetString(3))
                 End If
@@ -271,15 +267,12 @@ Public Class FrmListCap
                 OraConn.Open()
             End If
 
-            Dim Exist As Boolean = False
-
             OraCmd = New OracleCommand("Select Pedido, KG From Comp01.Listdata Where Pedido = :pPedido", OraConn)
             OraCmd.Parameters.AddWithValue("pPedido", LblPedido.Text)
 
             OraReader = OraCmd.ExecuteReader()
             While OraReader.Read()
                 If LblPedido.Text = Trim(OraReader.GetString(0)) Then
-                    Exist = True
                     dbPesoPedido = dbPesoPedido + Trim(OraReader.GetString(1))
                 End If
             End While
@@ -316,7 +309,6 @@ Public Class FrmListCap
             StrCodAlter = TxtCod.Text
 
             Dim Exist As Boolean = False
-            Dim ExistMast As Boolean = False
 
             ' Each branch of the UNION matches active items of company '90', one by alternate code
             ' and one by article number. Each branch keeps one row, and the UNION drops exact

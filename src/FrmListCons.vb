@@ -64,8 +64,8 @@ Public Class FrmListCons
       InvAdap.Fill(TablaInv)
       ' The columns exist only after Fill, so they can be set read-only only at this point.
       TablaInv.Columns.Item(0).ReadOnly = True
-      TablaInv.Columns.Item(1).[ReadOnly] = True
-      TablaInv.Columns.Item(2).[ReadOnly] = True
+      TablaInv.Columns.Item(1).ReadOnly = True
+      TablaInv.Columns.Item(2).ReadOnly = True
       BSList.DataSource = TablaInv
     Catch k As RowNotInTableException
       MessageBox.Show("No Hay Datos en la base de datos")
@@ -83,8 +83,8 @@ Public Class FrmListCons
       TablaInv.Locale = System.Globalization.CultureInfo.InvariantCulture
       InvAdap.Fill(TablaInv)
       TablaInv.Columns.Item(0).ReadOnly = True
-      TablaInv.Columns.Item(1).[ReadOnly] = True
-      TablaInv.Columns.Item(2).[ReadOnly] = True
+      TablaInv.Columns.Item(1).ReadOnly = True
+      TablaInv.Columns.Item(2).ReadOnly = True
       BSList.DataSource = TablaInv
     Catch k As RowNotInTableException
       MessageBox.Show("No Hay Datos en la base de datos")

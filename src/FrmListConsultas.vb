@@ -21,7 +21,6 @@ Public Class FrmListConsultas
     Private CodTrans() As String
     Private StrCodAlter As String
     Private iCant, iInd As Integer
-    Private e As Array
     Private dbPesoBulto, dbPesoPedido As Double
 
 
@@ -275,7 +274,7 @@ Public Class FrmListConsultas
                 ' Runs after the delete so the package and order totals leave out the removed
                 ' line. PesoAcu reads LblBulto, so it must run before LblBulto is cleared.
                 PesoAcu()
-                MsgBox("Se elimino el registro: " & Me.LblCodigo.Text & " exitosamente", 64)
+                MsgBox("Se elimino el registro: " & Me.LblCodigo.Text & " exitosamente", MsgBoxStyle.Information)
 
                 DataGrid1.DataSource = BSList
                 Listar()
@@ -355,7 +354,7 @@ Public Class FrmListConsultas
             OraAdapter.Fill(MyData)
             ' Runs after the update so that the sums include the new KG of this line.
             PesoAcu()
-            MsgBox("Se actualizo el registro: " & Me.LblCodigo.Text & " exitosamente", 64)
+            MsgBox("Se actualizo el registro: " & Me.LblCodigo.Text & " exitosamente", MsgBoxStyle.Information)
 
             DataGrid1.DataSource = BSList
             Listar()
@@ -426,7 +425,7 @@ Public Class FrmListConsultas
                 End While
 
             End If
-            Dim err As Boolean = False
+            Dim encontrado As Boolean = False
             OraCmd = New OracleCommand("SELECT a.no_arti, a.descripcion, b.cod_alterno, a.m3, a.kg FROM arinda a, arincodalt b, arinma c WHERE a.no_cia = '" & "90" & "' AND b.no_cia = a.no_cia AND b.no_arti = a.no_arti AND a.ind_activo = 'S' AND c.no_cia = a.no_cia AND c.clase = a.clase AND c.categoria = a.categoria AND c.no_arti = a.no_arti AND a.no_arti = '" & StrCodAlter & "' AND rownum = '1'", OraConn)
             OraReader = OraCmd.ExecuteReader
 
@@ -434,7 +433,7 @@ Public Class FrmListConsultas
                 ' Compares against the label text, not StrCodAlter, because the database returns
                 ' the reference with single quotes.
                 If Trim(OraReader.GetString(0)) = Me.LblCodigo.Text Then
-                    err = True
+                    encontrado = True
                     Code = Trim(OraReader.GetString(2))
                     Me.LblM3.Text = Trim(OraReader.GetString(3))
                     Me.LblKG.Text = Trim(OraReader.GetString(4))
@@ -444,7 +443,7 @@ Public Class FrmListConsultas
 
             OraReader.Close()
             ' A reference with no article leaves no per-unit values, so Calcular saves nothing.
-            If Not err Then
+            If Not encontrado Then
                 Me.LblM3.Text = ""
                 Me.LblKG.Text = ""
             End If
@@ -489,8 +488,6 @@ Public Class FrmListConsultas
                 OraConn.Open()
             End If
 
-            Dim existe As Boolean = False
-
             OraCmd = New OracleCommand("Select Pedido, BultoIni, BultoFin, KG From Comp01.Listdata " & _
                                        "Where Pedido = :pPedido and  BultoIni = :pBultoIni and " & _
                                        "BultoFin = :pBultoFin", OraConn)
@@ -502,7 +499,6 @@ Public Class FrmListConsultas
 
             While OraReader.Read()
                 If Me.LblPedido.Text = Trim(OraReader.GetString(0)) And StrBultoIni = Trim(OraReader.GetString(1)) And StrBultoFin = Trim(OraReader.GetString(2)) Then
-                    existe = True
                     ' KG comes back as text and is added as a number, so one unreadable value
                     ' sends this step to the catch. For example, lines of 10 and 4.5 KG in package
                     ' 3-5 give a PesoBulto of 14.5.
@@ -542,8 +538,6 @@ Public Class FrmListConsultas
                 OraConn.Open()
             End If
 
-            Dim existe2 As Boolean = False
-
             OraCmd = New OracleCommand("Select Pedido, KG From Comp01.Listdata " & _
                                        "Where Pedido = :pPedido", OraConn)
             OraCmd.Parameters.AddWithValue("pPedido", Me.LblPedido.Text)
@@ -552,7 +546,6 @@ Public Class FrmListConsultas
 
             While OraReader.Read()
                 If Me.LblPedido.Text = Trim(OraReader.GetString(0)) Then
-                    existe2 = True
                     ' Sums KG over all lines of the order, whatever their package.
                     dbPesoPedido = dbPesoPedido + Trim(OraReader.GetString(1))
                 End If

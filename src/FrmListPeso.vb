@@ -9,7 +9,7 @@ Public Class FrmListPeso
     ' The weight stored for the order, which GuardarPeso and mostrarpeso both look up.
     Private Const PesoPedido As String = "Select Pedido, Peso From PedidoPeso Where Pedido = @pedido"
 
-#Region "BOTON CANCELAR `y SALIR"
+#Region "BOTON CANCELAR Y SALIR"
     Private Sub BT_Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_Cancel.Click
         ' LblSalir holds the caller code, and with any value other than CA, CO or ME Cancel does
         ' nothing.
@@ -127,7 +127,7 @@ Public Class FrmListPeso
 
     Private Sub CalculoPesoPedido()
         Dim pesoTotal As Double = 0
-        Dim ultimo As String = CStr(0)
+        Dim ultimo As String = "0"
         Try
             ' Column 2 is the package's first number, so the package's rows come together.
             SqlCmd = New SqlCeCommand("Select Pedido, PesoBulto, BultoIni From ListData Where Pedido = @pedido Order By BultoIni, BultoFin", SqlConn)

@@ -19,7 +19,6 @@ Public Class FrmRvCap
 
     Private Sub Button_Salir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Salir.Click
         LblCodigo.Text = "" : LblCant.Text = ""
-        Dim i As Boolean
         Dim iRows As Integer = 0
         Dim iRows2 As Integer = 0
         ' The order's lines, then those not counted: equal counts mean nothing was counted.
@@ -30,7 +29,6 @@ Public Class FrmRvCap
             iRows = InvReader.GetValue(0)
         Loop
         InvReader.Close()
-        i = False
         SqlCmd = New SqlServerCe.SqlCeCommand("Select Count(*) From RvDetalle Where Pedido = @pedido And CantCap Is Null", SqlConn)
         SqlCmd.Parameters.AddWithValue("@pedido", LblPedido.Text)
         InvReader = SqlCmd.ExecuteReader
@@ -57,8 +55,6 @@ Public Class FrmRvCap
                 If TxtCant.TextLength > 7 Then
                     TxtCant.Text = ""
                 Else
-                    Dim i As Boolean
-                    i = False
                     USqlCmd = New SqlServerCe.SqlCeCommand(LineasPedido, SqlConn)
                     USqlCmd.Parameters.AddWithValue("@pedido", LblPedido.Text)
                     RevReader = USqlCmd.ExecuteReader
@@ -66,7 +62,6 @@ Public Class FrmRvCap
                         ' Only rows for the order on screen and the code found by Busqueda are
                         ' checked.
                         If LblPedido.Text = Trim(RevReader.GetString(0)) And LblCod.Text = Trim(RevReader.GetString(9)) Then
-                            i = True
                             ' The entry is added to what was already counted and checked against
                             ' the system total; with 10 in the system and 4 counted, an entry of 6
                             ' is accepted and 7 is refused.
@@ -144,8 +139,8 @@ Public Class FrmRvCap
 
     End Sub
     Private Sub Busqueda()
-        Dim i As Boolean
-        i = False
+        Dim encontrado As Boolean
+        encontrado = False
         RSqlCmd = New SqlServerCe.SqlCeCommand("Select Codigo, Referencia, M3U, KGU, CantSist, CantCap From RvDetalle Where Pedido = @pedido", SqlConn)
         RSqlCmd.Parameters.AddWithValue("@pedido", LblPedido.Text)
         RevReader = RSqlCmd.ExecuteReader
@@ -153,7 +148,7 @@ Public Class FrmRvCap
             ' A scan may match either the code column or the reference column. If several rows
             ' match, the labels keep the last one.
             If Trim(RevReader.GetString(0)) = TxtCodigo.Text Or Trim(RevReader.GetString(1)) = TxtCodigo.Text Then
-                i = True
+                encontrado = True
                 LblCod.Text = Trim(RevReader.GetString(0))
                 LblRef.Text = Trim(RevReader.GetString(1))
                 LblM3.Text = Trim(RevReader.GetString(2))
@@ -173,7 +168,7 @@ Public Class FrmRvCap
         Loop
         RevReader.Close()
 
-        If i = False Then
+        If encontrado = False Then
             MsgBox("Este codigo " & TxtCodigo.Text & " no pertenece a este pedido")
             TxtCodigo.Text = "" : TxtCodigo.Focus()
         End If
@@ -205,8 +200,6 @@ Public Class FrmRvCap
         MiArchivo.WriteLine(" ")
         'No. Pedido[tab]Referencia[tab]Codigo[tab]Cantidad Sist.[tab]Cantidad Cap.[tab]Peso[tab]M3
         MiArchivo.WriteLine("No. Pedido" & vbTab & "Referencia" & vbTab & "Codigo       " & vbTab & "Cantidad Sist." & vbTab & "Cantidad Cap." & vbTab & "Peso    " & vbTab & "M3     ")
-        Dim i As Boolean
-        i = False
         SqlCmd = New SqlServerCe.SqlCeCommand(LineasPedido, SqlConn)
         SqlCmd.Parameters.AddWithValue("@pedido", LblPedido.Text)
         InvReader = SqlCmd.ExecuteReader

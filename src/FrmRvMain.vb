@@ -113,8 +113,6 @@ Public Class FrmRvMain
                 Reporte.WriteLine("No. Pedido: " & TxtPedido.Text & " - Nombre del Cliente: " & Client & " - Pais: " & Pais)
                 Reporte.WriteLine(" ")
                 Reporte.WriteLine("No. Pedido" & ControlChars.Tab & "Referencia" & ControlChars.Tab & "Codigo       " & ControlChars.Tab & "Cantidad Sist." & ControlChars.Tab & "Cantidad Cap." & ControlChars.Tab & "Peso    " & ControlChars.Tab & "M3     ")
-                Dim EXISTS As Boolean
-                EXISTS = False
                 SqlCmd = New SqlCeCommand("Select Pedido, Referencia, Codigo, CantSist, M3U, KGU, COALESCE(CantCap, 0), COALESCE(KG, 0), COALESCE(M3, 0) From RvDetalle Where Pedido = @pedido", SqlConn)
                 SqlCmd.Parameters.AddWithValue("@pedido", TxtPedido.Text)
                 InvReader = SqlCmd.ExecuteReader()
