@@ -62,7 +62,6 @@ Public Class FrmListPeso
                 archivo.WriteLine(InvReader.GetString(0) & vbTab & InvReader.GetString(1) & vbTab & InvReader.GetString(5) & vbTab & InvReader.GetString(6) & vbTab & InvReader.GetString(7) & vbTab & InvReader.GetString(2) & vbTab & InvReader.GetString(4) & vbTab & InvReader.GetString(3) & vbTab & TxtPeso.Text & vbTab & InvReader.GetString(8) & vbTab & valor & vbTab & FrmListPedido.LblUserID.Text)
             End While
             InvReader.Close()
-            archivo.Close()
         End Using
         MsgBox("El peso para este pedido es: " & TxtPeso.Text & " KG", MsgBoxStyle.Information)
         FrmListPedido.Show()

@@ -100,7 +100,6 @@ Public Class FrmListSeriePais
                         ArchText.WriteLine(InvReader.GetString(0) & "" & vbTab & "" & InvReader.GetString(1) & "" & vbTab & "" & InvReader.GetString(2) & "" & vbTab & "" & InvReader.GetString(3) & "" & vbTab & "" & InvReader.GetString(4) & "" & vbTab & "" & InvReader.GetString(5) & "" & vbTab & "" & InvReader.GetString(6) & "" & vbTab & "" & InvReader.GetValue(7) & vbTab & "" & InvReader.GetValue(8))
                     End While
                     InvReader.Close()
-                    ArchText.Close()
                 End Using
                 MsgBox("El archivo se guardo correctamente", MsgBoxStyle.Information)
             Catch ex As Exception
